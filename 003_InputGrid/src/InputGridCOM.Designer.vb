@@ -1,0 +1,4 @@
+Partial Class InputGridCOM
+    Inherits InputGrid
+
+End Class
