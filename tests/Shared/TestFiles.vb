@@ -1,0 +1,40 @@
+Imports System.IO
+
+''' <summary>Fresh copies of the template database and a clean settings folder for each test.</summary>
+Public Module TestFiles
+    ''' <summary>The repository's root, found from the test assembly's folder.</summary>
+    Public Function RepoRoot() As String
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until File.Exists(Path.Combine(d.FullName, "zalmeRo.sln"))
+            d = d.Parent
+        Loop
+        Return d.FullName
+    End Function
+
+    ''' <summary>A new SQLite file made from the template script QMMaster220.sql, in a fresh temp folder.</summary>
+    Public Function FreshTemplate(Optional ByVal sName As String = "QMMaster220.mdb") As String
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "zalmeRoTest", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sDir)
+        Dim sFile As String = Path.Combine(sDir, sName)
+        Dim psi As New ProcessStartInfo("sqlite3", """" & sFile & """ "".read '" & Path.Combine(RepoRoot(), "010_zalmeRo", "src", "QMMaster220.sql") & "'""")
+        psi.UseShellExecute = False
+        Using p As Process = Process.Start(psi)
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New IOException("sqlite3 failed on the template script")
+        End Using
+        Return sFile
+    End Function
+
+    ''' <summary>The Jet-style connection string the program builds for a lab file.</summary>
+    Public Function ConnectionString(ByVal sFile As String) As String
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFile & ";Jet OLEDB:Database Password=x"
+    End Function
+
+    ''' <summary>The program's settings folder (CommonApplicationData\Velvefen\zalmeRo), emptied.</summary>
+    Public Function CleanSettingsFolder() As String
+        Dim sDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Velvefen", "zalmeRo")
+        If Directory.Exists(sDir) Then Directory.Delete(sDir, True)
+        Directory.CreateDirectory(sDir)
+        Return sDir
+    End Function
+End Module
