@@ -42,7 +42,7 @@ Partial Public Class dsResultsTransfer
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
             Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As QCSettings.zalmeroData.dsResultsTransfer = New QCSettings.zalmeroData.dsResultsTransfer()
+            Dim ds As Global.QCSettings.zalmeroData.dsResultsTransfer = New Global.QCSettings.zalmeroData.dsResultsTransfer()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             any1.Namespace = "http://www.w3.org/2001/XMLSchema"
             any1.MinOccurs = New Decimal(0)
