@@ -264,11 +264,12 @@ CREATE TABLE Calculations (
 
 INSERT INTO Version (TableName, DBVersion, DateTimeVersion) VALUES ('Global', 2.3, '2009-06-01 00:00:00');
 
--- ID equals Index: every ControlStripID holds the Index value.
+-- ID equals Index: every ControlStripID holds the Index value. The E-6 strip is read against a
+-- reference strip (Reference = 1); the others take their aims directly.
 INSERT INTO ControlStrips (ID, [Index], Manufacturer, NPR, Name, Description, Reference, Aim, ReverseOffsets, Hidden, Densitometer, Instructions) VALUES
     (1, 1, 'Generic', 'N', 'C-41 Control Strip', 'Colour negative film process C-41', 0, 1, 0, 0, 0, 'Read Dmin, LD and HD patches in red, green and blue.'),
     (2, 2, 'Generic', 'P', 'RA-4 Control Strip', 'Colour paper process RA-4', 0, 1, 0, 0, 0, 'Read Dmin, LD and HD patches in red, green and blue.'),
-    (3, 3, 'Generic', 'R', 'E-6 Control Strip', 'Colour reversal film process E-6', 0, 1, 0, 0, 0, 'Read Dmax, HD and LD patches in red, green and blue.'),
+    (3, 3, 'Generic', 'R', 'E-6 Control Strip', 'Colour reversal film process E-6', 1, 1, 0, 0, 0, 'Read Dmax, HD and LD patches in red, green and blue.'),
     (4, 4, 'Generic', 'V', 'B&W Film Strip', 'Black and white film process', 0, 1, 0, 0, 0, 'Read base+fog, speed and contrast patches in visual density.'),
     (5, 5, 'Generic', 'W', 'B&W Paper Strip', 'Black and white paper process', 0, 1, 0, 0, 0, 'Read white, mid and high patches in visual density.'),
     (6, 6, 'Generic', 'I', 'Printer Test Print', 'Colour printer balance print', 0, 1, 0, 0, 0, 'Read white, grey and dark patches in red, green and blue.');
