@@ -5,8 +5,8 @@ Imports System.Security.Cryptography
 Public Class cEncrypt
 	'Triple DES SP encryption
 	'using embedded key and IV
-	Private key() As Byte = New Byte(23) {}		'placeholder: 24-byte key
-	Private iv() As Byte = New Byte(7) {}		'placeholder: 8-byte IV
+	Private key() As Byte = Encoding.ASCII.GetBytes("zalmeRo QC licence key 1")
+	Private iv() As Byte = Encoding.ASCII.GetBytes("zalmeRoQ")
 	Private QCKey() As Byte = New Byte(23) {}	'placeholder: 24-byte key
 	Private Const padCode As Char = "2"c
 	Public Function EncryptToHex(ByVal inputInBytes() As Byte) As String

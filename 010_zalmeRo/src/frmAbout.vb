@@ -163,7 +163,7 @@ Public Class frmAbout
 
 
         ' A trial run is spent only when the user continues, not when the user exits.
-        If Register.IsRegistered = QCRegister.clsRegister.regStatus.REG_TRIAL Then
+        If Register.IsRegistered = rg.REG_TRIAL Then
             Register.DecrementUse()
         End If
         Register = Nothing

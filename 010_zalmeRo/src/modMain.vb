@@ -27,6 +27,12 @@ Module modMain
         REG_OK
         REG_NEAREXPIRE
     End Enum
+    Public Enum QCLabGroupType As Integer
+        MRO = 1
+    End Enum
+    Public Enum LabType As Integer
+        Search = 1
+    End Enum
     Public Enum fileupload As Byte
         FU_NULL
         FU_EXPIRED

@@ -42,7 +42,7 @@ Namespace My
         ''' it asks only when the setting is on, using sResponse as the caption. It returns False
         ''' only when the user answers No, and True when the setting is off.
         ''' </summary>
-        Default Public Property ConfirmWeb(ByVal sResponse As String) As Boolean
+        Default Public Property Item(ByVal sResponse As String) As Boolean
             Get
                 If sResponse = "" Then
                     Return My.Settings.confirmWeb
@@ -61,6 +61,14 @@ Namespace My
             End Get
             Set(ByVal Value As Boolean)
                 My.Settings.confirmWeb = Value
+            End Set
+        End Property
+        Public Property AllowInternet As Boolean
+            Get
+                Return My.Settings.confirmWeb
+            End Get
+            Set(ByVal value As Boolean)
+                My.Settings.confirmWeb = value
             End Set
         End Property
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup

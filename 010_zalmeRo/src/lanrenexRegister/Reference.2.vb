@@ -909,4 +909,129 @@ Namespace lanrenexRegister
         End Property
     End Class
     
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub DataServiceCompletedEventHandler(ByVal sender As Object, ByVal e As DataServiceCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub VersionCompletedEventHandler(ByVal sender As Object, ByVal e As VersionCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub Version2CompletedEventHandler(ByVal sender As Object, ByVal e As Version2CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub Version7CompletedEventHandler(ByVal sender As Object, ByVal e As Version7CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub Version9CompletedEventHandler(ByVal sender As Object, ByVal e As Version9CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub CallRegisterCompletedEventHandler(ByVal sender As Object, ByVal e As CallRegisterCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub QCRegister2CompletedEventHandler(ByVal sender As Object, ByVal e As QCRegister2CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub QCRegister3CompletedEventHandler(ByVal sender As Object, ByVal e As QCRegister3CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub QCRegister4CompletedEventHandler(ByVal sender As Object, ByVal e As QCRegister4CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub QCRegisterWebCompletedEventHandler(ByVal sender As Object, ByVal e As QCRegisterWebCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub QCRegisterWebDSCompletedEventHandler(ByVal sender As Object, ByVal e As QCRegisterWebDSCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub QCRegisterCompletedEventHandler(ByVal sender As Object, ByVal e As QCRegisterCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub RegisterStoreCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterStoreCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub RegisterStore2CompletedEventHandler(ByVal sender As Object, ByVal e As RegisterStore2CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub RegisterStoreUpdateCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterStoreUpdateCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub KeyCodeCompletedEventHandler(ByVal sender As Object, ByVal e As KeyCodeCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub CalcKeyCodeCompletedEventHandler(ByVal sender As Object, ByVal e As CalcKeyCodeCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub Calc34KeyCodeCompletedEventHandler(ByVal sender As Object, ByVal e As Calc34KeyCodeCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub SetVersion2CompletedEventHandler(ByVal sender As Object, ByVal e As SetVersion2CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub SetVersion9CompletedEventHandler(ByVal sender As Object, ByVal e As SetVersion9CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub LicenseOwnerCompletedEventHandler(ByVal sender As Object, ByVal e As LicenseOwnerCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub FileUploadCompletedEventHandler(ByVal sender As Object, ByVal e As FileUploadCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub FileUploadGetCompletedEventHandler(ByVal sender As Object, ByVal e As FileUploadGetCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub FileUploadCalcCompletedEventHandler(ByVal sender As Object, ByVal e As FileUploadCalcCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub FileUploadStoreCompletedEventHandler(ByVal sender As Object, ByVal e As FileUploadStoreCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub FileUploadDeleteCompletedEventHandler(ByVal sender As Object, ByVal e As FileUploadDeleteCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub RegisterDSCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterDSCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub FileDSCompletedEventHandler(ByVal sender As Object, ByVal e As FileDSCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub LicenseDSCompletedEventHandler(ByVal sender As Object, ByVal e As LicenseDSCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub CheckCompletedEventHandler(ByVal sender As Object, ByVal e As CheckCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class VersionCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+        
+        Public ReadOnly Property cmt() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),String)
+            End Get
+        End Property
+        
+        Public ReadOnly Property QcUrl() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),String)
+            End Get
+        End Property
+    End Class
 End Namespace
