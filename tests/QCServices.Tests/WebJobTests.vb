@@ -1,0 +1,38 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' The web jobs against the QCServices stand-in (stubs/start-services, 127.0.0.1:8765), reached
+''' as the program reaches its hosts: through a proxy, as http_proxy does for the program.
+''' </summary>
+Public Class WebJobTests
+    Shared Sub New()
+        Process.Start("bash", """" & Path.Combine(RepoRoot(), "stubs", "start-services") & """").WaitForExit()
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:8765")
+    End Sub
+
+    Private Shared Function Query(ByVal sFile As String, ByVal sSql As String) As String
+        Dim psi As New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSql & """")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Using p As Process = Process.Start(psi)
+            Return p.StandardOutput.ReadToEnd().Trim().Replace(vbLf, ";")
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub GetUpdatesAddsTheServiceMasterDataToTheLabFile()
+        Dim sFile As String = FreshTemplate("lab.mdb")
+        Dim iCount As Integer = 0
+        Dim sMsg As String = ""
+        Assert.True(New Global.QCSettings.update(sFile).getUpdates("LAB1", "12345678", iCount, sMsg), sMsg)
+        ' One strip with 2 inputs, 2 results and 2 limits, one equipment model and one process more than the template.
+        Assert.Equal(9, iCount)
+        Assert.Equal("C-41 Short Strip|N", Query(sFile, "SELECT Name,NPR FROM ControlStrips WHERE [Index]=7"))
+        Assert.Equal("D-min|R;HD|R", Query(sFile, "SELECT StepName,Red FROM ProcessInputs WHERE ControlStripID=7 ORDER BY Step"))
+        Assert.Equal("R1;R2-R1", Query(sFile, "SELECT Red FROM ProcessResults WHERE ControlStripID=7 ORDER BY Step"))
+        Assert.Equal("5;10", Query(sFile, "SELECT UControl FROM ProcessLimits WHERE ControlStripID=7 ORDER BY Step"))
+        Assert.Equal("7|C-41", Query(sFile, "SELECT COUNT(*),(SELECT Process FROM EquipmentMaster WHERE Model='Dip and dunk film processor') FROM EquipmentMaster"))
+        Assert.Equal("6|N", Query(sFile, "SELECT COUNT(*),(SELECT NPR FROM Process WHERE ProcessName='ECN-2') FROM Process"))
+    End Sub
+End Class
