@@ -8,33 +8,19 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Friend Enum OleDbType
-        Empty = 0
         SmallInt = 2
         [Integer] = 3
         [Single] = 4
         [Double] = 5
         Currency = 6
         [Date] = 7
-        BSTR = 8
         [Boolean] = 11
-        [Decimal] = 14
-        TinyInt = 16
         UnsignedTinyInt = 17
-        BigInt = 20
-        Guid = 72
-        Binary = 128
-        [Char] = 129
         WChar = 130
-        Numeric = 131
         DBDate = 133
-        DBTime = 134
-        DBTimeStamp = 135
         VarChar = 200
-        LongVarChar = 201
         VarWChar = 202
         LongVarWChar = 203
-        VarBinary = 204
-        LongVarBinary = 205
     End Enum
 
     Friend NotInheritable Class OleDbCommand
@@ -179,19 +165,10 @@ Namespace Global.System.Data.OleDb
             OleDbType = dataType
         End Sub
 
-        Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer)
+        Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer, ByVal srcColumn As String)
             Me.New(name, dataType)
             Me.Size = size
-        End Sub
-
-        Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer, ByVal srcColumn As String)
-            Me.New(name, dataType, size)
             SourceColumn = srcColumn
-        End Sub
-
-        Public Sub New(ByVal parameterName As String, ByVal dbType As OleDbType, ByVal size As Integer, ByVal direction As ParameterDirection, ByVal isNullable As Boolean, ByVal precision As Byte, ByVal scale As Byte, ByVal srcColumn As String, ByVal srcVersion As DataRowVersion, ByVal value As Object)
-            Me.New(parameterName, dbType, size, direction, precision, scale, srcColumn, srcVersion, False, value)
-            Me.IsNullable = isNullable
         End Sub
 
         Public Sub New(ByVal parameterName As String, ByVal dbType As OleDbType, ByVal size As Integer, ByVal direction As ParameterDirection, ByVal precision As Byte, ByVal scale As Byte, ByVal sourceColumn As String, ByVal sourceVersion As DataRowVersion, ByVal sourceColumnNullMapping As Boolean, ByVal value As Object)
@@ -234,10 +211,6 @@ Namespace Global.System.Data.OleDb
 
         Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType) As OleDbParameter
             Return Add(New OleDbParameter(parameterName, oleDbType))
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType, ByVal size As Integer) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType, size))
         End Function
 
         Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType, ByVal size As Integer, ByVal sourceColumn As String) As OleDbParameter
