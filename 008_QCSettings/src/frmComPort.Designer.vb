@@ -41,6 +41,9 @@ Partial Class frmComPort
         Me.ToolTipCOM = New System.Windows.Forms.ToolTip(Me.components)
         Me.lblMessage = New System.Windows.Forms.Label
         Me.LabelUse3Decimal = New System.Windows.Forms.Label
+        Me.tmrRead = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrRead.Interval = 100
+        Me.tmrRead.Enabled = True
         Me.gbSpeed.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -271,4 +274,5 @@ Partial Class frmComPort
     Friend WithEvents ToolTipCOM As System.Windows.Forms.ToolTip
     Friend WithEvents lblMessage As System.Windows.Forms.Label
     Friend WithEvents LabelUse3Decimal As System.Windows.Forms.Label
+    Friend WithEvents tmrRead As System.Windows.Forms.Timer
 End Class

@@ -370,7 +370,7 @@ Public Class frmComPort
     ''' </summary>
     Public Sub Clear()
 
-        If SerialPort1.IsOpen Then
+        If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then
             SerialPort1.ReadExisting()
         End If
         sDataIn = ""
@@ -411,6 +411,14 @@ Public Class frmComPort
 
     Private Sub SerialPort1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         GetDataIn()
+    End Sub
+
+    ' Mono never raises DataReceived, so waiting bytes are read here, on the UI thread.
+    Private Sub tmrRead_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRead.Tick
+        If Not SerialPort1.IsOpen OrElse SerialPort1.BytesToRead = 0 Then Exit Sub
+        tmrRead.Enabled = False
+        GetDataIn()
+        tmrRead.Enabled = True
     End Sub
 
     Private Sub errorMessage(ByVal [Text] As String)
