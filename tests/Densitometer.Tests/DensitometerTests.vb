@@ -1,0 +1,107 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>Readings sent by the densitometer stand-in (stubs/densitometer, started by stubs/start-services)
+''' through the serial port into the strip reading grid, set up as frmDensInput sets it up.</summary>
+Public Class DensitometerTests
+    Private Const sDevice As String = "/dev/ttyUSB97"
+
+    Private Function OpenGrid(ByVal myForm As Form, ByVal sNPR As String, ByRef mySettings As Global.QCSettings.QCsettings.xmlSetting) As Global.InputGrid.InputGridCOM
+        ' Without the modem-line shim the port cannot open and the program shows a box that would hang the run.
+        Assert.Contains("libtiocm.so", Environment.GetEnvironmentVariable("LD_PRELOAD"))
+        Assert.True(File.Exists(sDevice), "run stubs/start-services first")
+        CleanSettingsFolder()
+        mySettings = New Global.QCSettings.QCsettings.xmlSetting(True)
+        mySettings.Port = sDevice
+        mySettings.EnableCom = True
+        mySettings.AutoID = True
+        Dim myInputs As New DataTable
+        Dim myEnable As New DataTable
+        For Each sCol As String In {"Step", "Red", "Green", "Blue", "DisplayOrder"}
+            myInputs.Columns.Add(sCol, If(sCol = "Step", GetType(String), GetType(Integer)))
+            If sCol <> "Step" Then myEnable.Columns.Add(sCol, If(sCol = "DisplayOrder", GetType(Integer), GetType(Boolean)))
+        Next
+        For Each sStep As String In {"LD", "MD", "HD"}
+            myInputs.Rows.Add(sStep, DBNull.Value, DBNull.Value, DBNull.Value, myInputs.Rows.Count + 1)
+            myEnable.Rows.Add(True, True, True, myEnable.Rows.Count + 1)
+        Next
+        Dim myGrid As New Global.InputGrid.InputGridCOM(mySettings)
+        myForm.Controls.Add(myGrid)
+        myForm.Show()
+        myGrid.Initialize(myInputs, myEnable, sNPR, "Step", 200, False)
+        Return myGrid
+    End Function
+
+    Private Sub Feed(ByVal ParamArray sLines() As String)
+        Dim psi As New ProcessStartInfo(Path.Combine(RepoRoot(), "stubs", "densitometer", "feed"), String.Join(" ", From s In sLines Select """" & s & """"))
+        psi.UseShellExecute = False
+        Using p As Process = Process.Start(psi)
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    Private Function Row(ByVal myGrid As Global.InputGrid.InputGridCOM, ByVal iRow As Integer) As String
+        Return String.Join(" ", From myCell As DataGridViewCell In myGrid.dgvInput.Rows(iRow).Cells Select sValue = myCell.Value.ToString())
+    End Function
+
+    ''' <summary>Lets the form's timer read the port until bDone or two seconds have passed.</summary>
+    Private Sub WaitFor(ByVal bDone As Func(Of Boolean))
+        Dim tEnd As Date = Now.AddSeconds(2)
+        Do Until bDone() OrElse Now > tEnd
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub ReadingsThroughThePortFillTheGridByTag()
+        Using myForm As New Form
+            Dim mySettings As Global.QCSettings.QCsettings.xmlSetting = Nothing
+            Dim myGrid = OpenGrid(myForm, "P", mySettings)
+            ' 3-digit, decimal and 4-digit devices; the tag picks the column; the next step after Blue.
+            Feed("R123 G045 B067", "R1.00 B1.20", "R2006 G2106 B2206")
+            WaitFor(Function() Row(myGrid, 2) <> "HD   ")
+            Assert.Equal("LD 123 45 67", Row(myGrid, 0))
+            Assert.Equal("MD 100  120", Row(myGrid, 1))
+            Assert.Equal("HD 201 211 221", Row(myGrid, 2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilterMismatchIsAskedAndNoDiscardsYesStopsAsking()
+        Using myForm As New Form
+            Dim mySettings As Global.QCSettings.QCsettings.xmlSetting = Nothing
+            ' A film strip: paper tags (upper-case C M Y) mean the wrong filter set.
+            Dim myGrid = OpenGrid(myForm, "N", mySettings)
+            Dim sAnswer As DialogResult = DialogResult.No
+            Dim iAsked As Integer = 0
+            Using tmrAnswer As New Timer
+                tmrAnswer.Interval = 50
+                AddHandler tmrAnswer.Tick, Sub()
+                                               For Each myBox As Form In Application.OpenForms
+                                                   If myBox.Text = "Data format" AndAlso myBox.Visible Then
+                                                       iAsked += 1
+                                                       myBox.DialogResult = sAnswer
+                                                       Exit For
+                                                   End If
+                                               Next
+                                           End Sub
+                tmrAnswer.Start()
+                Feed("C123 M045 Y067")
+                WaitFor(Function() iAsked = 1)
+                Assert.Equal(1, iAsked)
+                Assert.Equal("LD   ", Row(myGrid, 0))
+
+                sAnswer = DialogResult.Yes
+                Feed("C123 M045 Y067")
+                WaitFor(Function() iAsked = 2)
+                Assert.False(mySettings.AutoID)
+                Feed("C123 M045 Y067")
+                WaitFor(Function() Row(myGrid, 0) <> "LD   ")
+                Assert.Equal(2, iAsked)
+                Assert.Equal("LD 123 45 67", Row(myGrid, 0))
+            End Using
+        End Using
+    End Sub
+End Class
