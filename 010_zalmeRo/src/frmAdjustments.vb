@@ -63,8 +63,17 @@ Public Class frmAdjustments
         ShowFactors(myAdjust.newUpdateAdjustmentTable(iCSID))
     End Sub
 
+    ''' <summary>
+    ''' A new grid for each table: Mono's DataGridView fails when a bound grid is given new columns.
+    ''' </summary>
     Private Sub ShowFactors(ByVal dt As DataTable)
         myFactors = dt
+        Dim myGrid As New InputGrid.InputGrid
+        myGrid.Location = InputGridFactors.Location
+        GroupBoxFactors.Controls.Remove(InputGridFactors)
+        InputGridFactors.Dispose()
+        InputGridFactors = myGrid
+        GroupBoxFactors.Controls.Add(InputGridFactors)
         InputGridFactors.Initialize(myFactors, myAdjust.inputsTable, "Parameter", GroupBoxFactors.Height - 30)
     End Sub
 
