@@ -1,5 +1,6 @@
 Imports System.IO
 Imports Xunit
+Imports zalmeRo
 
 ''' <summary>
 ''' The web jobs against the QCServices stand-in (stubs/start-services, 127.0.0.1:8765), reached
@@ -34,5 +35,47 @@ Public Class WebJobTests
         Assert.Equal("5;10", Query(sFile, "SELECT UControl FROM ProcessLimits WHERE ControlStripID=7 ORDER BY Step"))
         Assert.Equal("7|C-41", Query(sFile, "SELECT COUNT(*),(SELECT Process FROM EquipmentMaster WHERE Model='Dip and dunk film processor') FROM EquipmentMaster"))
         Assert.Equal("6|N", Query(sFile, "SELECT COUNT(*),(SELECT NPR FROM Process WHERE ProcessName='ECN-2') FROM Process"))
+    End Sub
+
+    <Fact>
+    Public Sub WebBackupRoundTrip()
+        CleanSettingsFolder()
+        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        Dim sFile As String = FreshTemplate("backup.mdb")
+        Dim sRestored As String = Path.Combine(Path.GetDirectoryName(sFile), "restored.mdb")
+        Assert.Equal("Transfer completed successfully; files match", Transfer(frmTransferStatus.eMode.backup, sFile))
+        Assert.Equal("Transfer complete; files match", Transfer(frmTransferStatus.eMode.restore, sRestored))
+        Assert.Equal(File.ReadAllBytes(sFile), File.ReadAllBytes(sRestored))
+    End Sub
+
+    ''' <summary>What frmWebBackup's Backup and Restore open: the transfer dialog, until its transfer ends.</summary>
+    Private Function Transfer(ByVal mode As frmTransferStatus.eMode, ByVal sFile As String) As String
+        Using frm As New frmTransferStatus
+            frm.mode = mode
+            frm.filename = sFile
+            frm.serverFileName = "backup.mdb"
+            frm.folder = "QCTEST01"
+            frm.Show()
+            Dim dEnd As Date = Now.AddSeconds(60)
+            Do
+                Windows.Forms.Application.DoEvents()
+            Loop Until frm.lblMsg.Text.EndsWith("; files match") OrElse frm.lblMsg.Text.ToUpper().Contains("ERROR") OrElse Now > dEnd
+            Return frm.lblMsg.Text
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub InternetActivationIsRefused()
+        CleanSettingsFolder()
+        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        Dim sMessage As String = ""
+        Assert.False(New QCRegister.clsRegister().verifyRegistration(sMessage))
+        zalmeRo.My.MySettings.Default.confirmWeb = False
+        Using frm As New frmRegister
+            frm.Show()
+            frm.btnWebRegister.PerformClick()
+            Assert.Equal("Error", frm.lblStatus.Text)
+        End Using
+        Assert.Equal(CByte(rg.REG_TRIAL), New QCRegister.clsRegister().IsRegistered())
     End Sub
 End Class
