@@ -3,6 +3,7 @@ Public Class ChartTrilinear
     Enum chartType
         Trilinear
         Linear
+        Isotopes
     End Enum
 
     Const pi As Double = 3.14159265358979
