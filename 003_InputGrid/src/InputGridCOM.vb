@@ -197,7 +197,8 @@ Public Class InputGridCOM
 #End Region
 
 #Region "Grid"
-    Private Sub dgvInput_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvInput.CellValidated
+    ' After the edit ends, so the typed value is in the cell (Mono commits it after CellValidated).
+    Private Sub dgvInput_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvInput.CellEndEdit
         raiseSelectionChangeEvent()
     End Sub
 

@@ -333,7 +333,6 @@ Partial Public Class frmAimsWizard1
             item.Text = arrLocAims.Aim
             item.aimsSourceID = arrLocAims.AimSourceID
             item.NPR = arrLocAims.NPR
-            ' Name also names the first subitem, so SubItems("Aim") later returns the aim text.
             item.Name = "Aim"
             item.ForeColor = Color.Blue
             ListViewAims.Items.Add(item)
@@ -1457,7 +1456,7 @@ Partial Public Class frmAimsWizard1
                 ' The current aim is not reloaded, but it is still selected and scrolled into
                 ' view.
                 If aimsSourceID <> aimData.aimsSourceID Then
-                    selectCode(aimsSourceID, item.SubItems("Aim").Text, item.NPR, eqid)
+                    selectCode(aimsSourceID, item.Text, item.NPR, eqid)
                 End If
                 item.Selected = True
                 item.EnsureVisible()
@@ -1663,7 +1662,7 @@ Partial Public Class frmAimsWizard1
         If e.IsSelected = True Then
             Dim iID As Integer = CType(e.Item, myListViewItem).aimsSourceID
             lastSelectedItem = e.Item
-            selectCode(iID, e.Item.SubItems("Aim").Text, CType(e.Item, myListViewItem).NPR)
+            selectCode(iID, e.Item.Text, CType(e.Item, myListViewItem).NPR)
             chkShowDetails.Enabled = True
         Else
             ' ItemSelectionChanged also fires for the item losing selection, before the new item
