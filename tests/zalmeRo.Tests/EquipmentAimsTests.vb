@@ -78,4 +78,22 @@ Public Class EquipmentAimsTests
             Assert.True(frm.lstEquipment.GetItemChecked(0))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ChangedVariantIsSavedWithTheAim()
+        Dim sFile As String = FreshLab()
+        Dim myAims As New QCAims.QCAims.StepAims(sFile)
+        Dim tAim As DataTable = myAims.newAimTable(1)
+        For Each row As DataRow In tAim.Rows
+            row("Red") = 100 : row("Green") = 90 : row("Blue") = 80
+        Next
+        Dim iAimID As Integer = myAims.updateAim(tAim, 0, "C41", "C41", 1, 1, 0, Nothing, 0, Now.AddYears(1), "")
+        ' Change variant offers the strip's variants; the one picked is stored by the next Save aim.
+        Dim dtVariants As DataTable = New QCAims.QCAims.DataAims(sFile).getVariants(1)
+        Assert.Equal(2, dtVariants.Rows.Count)
+        myAims.updateAim(tAim, iAimID, "C41", "C41", 1, CInt(dtVariants.Rows(1)("Index")), 0, Nothing, 0, Now.AddYears(1), "")
+        Dim myInfo As New QCAims.QCAims.AimsInfo(sFile)
+        Assert.Equal(0, myInfo.countAims("C41", 1, 1))
+        Assert.Equal(1, myInfo.countAims("C41", 1, 2))
+    End Sub
 End Class
