@@ -375,6 +375,8 @@ Public Class frmMain
                         e.Value = My.Resources.PrintTest ' "I" = print test
 
                 End Select
+                ' Mono's image cell paints only an Image, not an Icon.
+                If TypeOf e.Value Is Icon Then e.Value = DirectCast(e.Value, Icon).ToBitmap()
             Catch ex As Exception
 
             End Try
