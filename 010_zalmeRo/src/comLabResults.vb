@@ -760,7 +760,7 @@ Public Class comLabResults
             qcService.Dispose()
         End Try
 
-        Return bReturn
+        Return bReturn AndAlso ret = enumSend.success
 
     End Function
 

@@ -46,6 +46,13 @@ Public Class WebJobTests
         Assert.Equal("Transfer completed successfully; files match", Transfer(frmTransferStatus.eMode.backup, sFile))
         Assert.Equal("Transfer complete; files match", Transfer(frmTransferStatus.eMode.restore, sRestored))
         Assert.Equal(File.ReadAllBytes(sFile), File.ReadAllBytes(sRestored))
+        ' List files and Delete selected file, as frmWebBackup calls them.
+        Using ws As New zalmeroQCDataBackup.MTOMWse
+            Assert.Contains("backup.mdb", ws.GetFilesList("QCTEST01"))
+            Assert.Equal("backup.mdb", ws.GetFilesListDS("QCTEST01").Tables(0).Rows(0)(0))
+            Assert.True(ws.DeleteFile("QCTEST01", "backup.mdb"))
+            Assert.DoesNotContain("backup.mdb", ws.GetFilesList("QCTEST01"))
+        End Using
     End Sub
 
     ''' <summary>What frmWebBackup's Backup and Restore open: the transfer dialog, until its transfer ends.</summary>
@@ -77,5 +84,38 @@ Public Class WebJobTests
             Assert.Equal("Error", frm.lblStatus.Text)
         End Using
         Assert.Equal(CByte(rg.REG_TRIAL), New QCRegister.clsRegister().IsRegistered())
+    End Sub
+
+    <Fact>
+    Public Sub SendDataTransfersUnsentResultsOnce()
+        CleanSettingsFolder()
+        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        Call New QCRegister.clsRegister().verifyRegistration("")
+        Dim sFile As String = FreshTemplate("send.mdb")
+        pubSettings.FileName = sFile
+        pubDataConnect = New DataConnect(sFile)
+        ' A lab the service has not seen, with one equipment, one aim and two readings saved by the program.
+        Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Send lab", Guid.NewGuid().ToString("N").Substring(0, 12)))
+        Assert.True(New DataEquipment(sFile).AddEquipment("Proc1", "M1", "C-41", "N", 1))
+        Query(sFile, "INSERT INTO AimsSource (ID, Code, Aim, ControlStripID, ControlVariantID, ReferenceStripID, ReferenceOffsetID, AdjustmentID) VALUES (5,'C1','Aim1',1,0,0,0,0);INSERT INTO Aims (AimsSourceID, Step, Density, Red, Green, Blue) SELECT 5, Step, 100, 100, 100, 100 FROM ProcessResults WHERE ControlStripID = 1")
+        For i As Integer = 1 To 2
+            Dim myInput As New dataInput1(sFile, 1, 1, 5)
+            myInput.datetime = Now.AddDays(-i)
+            For Each row As DataRow In myInput.Inputs.Rows
+                For Each col As DataColumn In myInput.Inputs.Columns
+                    If col.DataType Is GetType(Int32) Then row(col) = 100 + i
+                Next
+            Next
+            Assert.True(myInput.DataSave(0))
+        Next
+        Using frm As New frmSendData(False)
+            frm.Show()
+            Assert.True(frm.SendData(sFile, 0, "", False), frm.txtStatus.Text)
+            Assert.Contains("Records added: 2", frm.txtStatus.Text)
+            Assert.Equal("0|2", Query(sFile, "SELECT COUNT(*),(SELECT COUNT(*) FROM ResultsSource) FROM ResultsSource WHERE DateSent IS NULL"))
+            frm.txtStatus.Text = ""
+            Assert.True(frm.SendData(sFile, 0, "", False))
+            Assert.Contains("No data to send", frm.txtStatus.Text)
+        End Using
     End Sub
 End Class
