@@ -258,7 +258,7 @@ Public Class frmAbout
     Private Sub LinkUpgrade_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkUpgrade.LinkClicked, LinkBuy.LinkClicked
 
         ' Both links open their own display text, so editing the Text changes the target.
-        System.Diagnostics.Process.Start(CType(sender, LinkLabel).Text)
+        OpenUrl(CType(sender, LinkLabel).Text)
     End Sub
 
     

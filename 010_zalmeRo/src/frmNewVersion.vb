@@ -19,7 +19,7 @@ Public Class frmNewVersion
 
     Private Sub lnkUrl_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkUrl.LinkClicked
         ' Shell-starting the text opens it with its default handler, such as the browser.
-        System.Diagnostics.Process.Start(lnkUrl.Text)
+        OpenUrl(lnkUrl.Text)
     End Sub
 
     Private Sub frmNewVersion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -119,7 +119,7 @@ Public Class frmRegister
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' The link opens whatever text the label holds, so the text must stay a full address.
-        System.Diagnostics.Process.Start(CType(sender, Windows.Forms.LinkLabel).Text)
+        OpenUrl(CType(sender, Windows.Forms.LinkLabel).Text)
     End Sub
 
     Private Sub btnKeyFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKeyFile.Click

@@ -11,7 +11,7 @@ Public Class frmUpgrade
 
 
     Private Sub LinkUpgrade_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkUpgrade.LinkClicked
-        System.Diagnostics.Process.Start(Me.LinkUpgrade.Text)
+        OpenUrl(Me.LinkUpgrade.Text)
     End Sub
 
     Private Sub frmUpgrade_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
