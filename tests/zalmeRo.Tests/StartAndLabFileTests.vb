@@ -1,0 +1,180 @@
+Imports Xunit
+Imports System.IO
+Imports System.Windows.Forms
+Imports zalmeRo
+
+''' <summary>The start (issue 8) and the lab-file jobs of the File and View menus (issue 11): new, open, upgrade,
+''' data folder, ownership, lab details, memo.</summary>
+Public Class StartAndLabFileTests
+    Private asked As New List(Of String)
+
+    ''' <summary>A fresh machine (settings, template beside zalmeRo.exe) and a lab file made as frmNewFile makes it.</summary>
+    Private Function NewLab(ByVal sLab As String, ByVal sRegCode As String) As String
+        CleanSettingsFolder()
+        Dim sTemplate As String = FreshTemplate()
+        File.Copy(sTemplate, Path.Combine(Global.zalmeRo.My.MyProject.Application.Info.DirectoryPath, "QMMaster220.mdb"), True)
+        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        myLabList = Nothing
+        Dim sFile As String = Path.Combine(Path.GetDirectoryName(sTemplate), sLab & ".mdb")
+        FileCopy(sTemplate, sFile)
+        Dim myConnect As New DataConnect(sFile)
+        Assert.True(New DataLabDetails(myConnect.oleConnection).NewLab(sLab, "L1"))
+        Dim myVersion As New dataVersion(myConnect.oleConnection)
+        myVersion.Register = sRegCode
+        Return sFile
+    End Function
+
+    ''' <summary>Runs the action while dialogs are answered: message boxes by caption (OK if not listed), other
+    ''' listed forms (input box, folder dialog) with OK, the trial About box with "Run software".</summary>
+    Private Sub Answering(ByVal answers As Dictionary(Of String, DialogResult), ByVal action As Action)
+        Using tmrAnswer As New Timer
+            tmrAnswer.Interval = 50
+            AddHandler tmrAnswer.Tick, Sub()
+                                           For Each myForm As Form In Application.OpenForms
+                                               If Not myForm.Visible OrElse Not myForm.Modal OrElse myForm.DialogResult <> DialogResult.None Then Continue For
+                                               If TypeOf myForm Is frmAbout Then
+                                                   asked.Add(myForm.Text)
+                                                   DirectCast(myForm, frmAbout).btnContinue.PerformClick()
+                                               ElseIf myForm.GetType().Name = "MessageBoxForm" Then
+                                                   asked.Add(myForm.Text)
+                                                   myForm.DialogResult = If(answers.ContainsKey(myForm.Text), answers(myForm.Text), DialogResult.OK)
+                                               ElseIf answers.ContainsKey(myForm.Text) Then
+                                                   asked.Add(myForm.Text)
+                                                   myForm.DialogResult = DialogResult.OK
+                                               Else
+                                                   Continue For
+                                               End If
+                                               Exit For
+                                           Next
+                                       End Sub
+            tmrAnswer.Start()
+            action()
+        End Using
+    End Sub
+
+    ''' <summary>As MyApplication_Startup: the data version from the template, the licence check (the trial's
+    ''' "Run software"), then the main window opening pubSettings.FileName.</summary>
+    Private Function MainWindow(ByVal sFile As String, ByVal answers As Dictionary(Of String, DialogResult)) As MDIParentQC
+        Global.zalmeRo.My.MyProject.Application.QCDataVersion = New Global.zalmeRo.My.MasterDBVersion().DataVersion
+        Answering(answers, Sub() Global.zalmeRo.My.MyProject.Application.CheckRegStartup())
+        Assert.True(Global.zalmeRo.My.MyProject.Application.isRegistered)
+        pubSettings.FileName = sFile
+        Dim frm As MDIParentQC = Nothing
+        Answering(answers, Sub() frm = New MDIParentQC)
+        Return frm
+    End Function
+
+    Private Function Grid(ByVal frm As MDIParentQC) As DataGridView
+        Return frm.MdiChildren.OfType(Of frmMain).Single().dgvMain
+    End Function
+
+    <Fact>
+    Public Sub TrialStartOpensANewLabFileInTheLabStatusGrid()
+        Dim sFile As String = NewLab("Test Lab", "00000000")
+        Assert.True(New DataEquipment(sFile).AddEquipment("Film line", "Minilab film processor", "C-41", "N", 1))
+        Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"Densitometer", DialogResult.No}, {"Test Lab No aims", DialogResult.No}})
+            Assert.Equal({"About", "Densitometer", "Test Lab No aims"}, asked)
+            Assert.Equal(2.3F, Global.zalmeRo.My.MyProject.Application.QCDataVersion)
+            Assert.Equal("zalmeRo - Test Lab", frm.Text)
+            Assert.Equal(1, Grid(frm).Rows.Count)
+            Assert.False(frm.OwnershipToolStripMenuItem.Available)
+            Dim myVersion As New dataVersion(pubDataConnect.oleConnection)
+            Assert.Equal(pubSettings.RegCode, myVersion.Register)
+            Assert.Equal(2.3F, myVersion.Version)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LabDetailsSavedInTheFormAreReadBack()
+        pubDataConnect = New DataConnect(NewLab("Test Lab", "00000000"))
+        Using frm As New frmLabDetails
+            frm.Show()
+            Assert.True(frm.lblInsufficientData.Visible)
+            frm.txtContact.Text = "Ann Smith"
+            frm.txtEmail.Text = "ann@lab.example"
+            frm.btnSave.PerformClick()
+            Assert.False(frm.lblInsufficientData.Visible)
+        End Using
+        Dim myDetails As New DataLabDetails(pubDataConnect.oleConnection)
+        Assert.True(myDetails.OpenLabData())
+        Assert.Equal({"Test Lab", "L1", "Ann Smith", "ann@lab.example"}, {myDetails.LabName, myDetails.LabID, myDetails.ContactName, myDetails.EmailAddress})
+    End Sub
+
+    <Fact>
+    Public Sub OpenChecksTheFileIsALabFile()
+        Dim sFile As String = NewLab("Test Lab", "00000000")
+        Assert.True(New cFileCheck().FileCheck(New DataConnect(sFile).oleConnection))
+        Dim sOther As String = Path.Combine(Path.GetDirectoryName(sFile), "other.mdb")
+        Process.Start("sqlite3", """" & sOther & """ ""CREATE TABLE x (id INTEGER)""").WaitForExit()
+        Dim bOK As Boolean = True
+        Answering(New Dictionary(Of String, DialogResult), Sub() bOK = New cFileCheck().FileCheck(New DataConnect(sOther).oleConnection))
+        Assert.False(bOK)
+        Assert.Equal({"Invalid file"}, asked)
+    End Sub
+
+    <Fact>
+    Public Sub AnOlderLabFileIsUpgradedWhenOpened()
+        ' A 2.1 lab file: Equipment still holds its aim and status columns, there is no EquipmentIndex.
+        Dim sFile As String = NewLab("Old Lab", "00000000")
+        Dim sSql As String = "UPDATE Version SET DBVersion=2.1 WHERE TableName='Global'; DROP TABLE EquipmentIndex;" &
+            " ALTER TABLE Equipment ADD VariantID INTEGER; ALTER TABLE Equipment ADD Status SMALLINT; ALTER TABLE Equipment ADD Score INTEGER;" &
+            " ALTER TABLE Equipment ADD Monitors INTEGER; ALTER TABLE Equipment ADD LastMonDate DATETIME;" &
+            " INSERT INTO Equipment (Name, Model, NPR, ProcessName, Enabled, Status, Monitors) VALUES ('Film line', 'Minilab film processor', 'N', 'C-41', 1, 0, 4);" &
+            " INSERT INTO LabMemo ([DateTime], Memo) VALUES ('2010-01-02 10:00:00', 'New chemistry')"
+        Process.Start("sqlite3", """" & sFile & """ """ & sSql & """").WaitForExit()
+        Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"Upgrade", DialogResult.Yes}, {"Densitometer", DialogResult.No}, {"Old Lab No aims", DialogResult.No}})
+            Assert.Equal({"About", "Upgrade", "Densitometer", "Old Lab No aims"}, asked)
+            Assert.Equal("zalmeRo - Old Lab", frm.Text)
+            Assert.Equal(1, Grid(frm).Rows.Count)
+        End Using
+        Assert.True(File.Exists(sFile & ".old"))
+        Assert.Equal(2.3F, New dataVersion(New DataConnect(sFile).oleConnection).Version)
+        Dim tMemos As DataTable = New DataMemo(sFile).Memos()
+        Assert.Equal("New chemistry", tMemos.Rows(0)("Memo"))
+        Assert.StartsWith("Data upgraded to version", CStr(tMemos.Rows(1)("Memo")))
+    End Sub
+
+    <Fact>
+    Public Sub DataFolderDefaultsToLabdataInDocuments()
+        Dim sFile As String = NewLab("Test Lab", "00000000")
+        Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"No equipment", DialogResult.No}})
+            pubSettings.DataFolder = ""
+            Answering(New Dictionary(Of String, DialogResult) From {{"Browse For Folder", DialogResult.OK}}, Sub() frm.FindFolder())
+        End Using
+        Assert.Equal(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "labdata"), pubSettings.DataFolder)
+        Assert.True(Directory.Exists(pubSettings.DataFolder))
+    End Sub
+
+    <Fact>
+    Public Sub OwnershipOfALabFileFromAnotherSiteIsTaken()
+        Dim sFile As String = NewLab("Test Lab", "87654321")
+        Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"No equipment", DialogResult.No}, {"Data file ownership", DialogResult.Yes}})
+            Assert.True(frm.OwnershipToolStripMenuItem.Available)
+            Assert.Equal("87654321", pubSettings.fileCode)
+            asked.Clear()
+            Answering(New Dictionary(Of String, DialogResult) From {{"Data file ownership", DialogResult.Yes}}, Sub() frm.OwnershipToolStripMenuItem.PerformClick())
+            Assert.Equal({"Data file ownership", "Data file ownership", "Ownership"}, asked)
+        End Using
+        Assert.Equal(pubSettings.RegCode, pubSettings.fileCode)
+        Assert.Equal(pubSettings.RegCode, New dataVersion(New DataConnect(sFile).oleConnection).Register)
+    End Sub
+
+    <Fact>
+    Public Sub MemosAreAddedEditedAndDeleted()
+        Dim sFile As String = NewLab("Test Lab", "00000000")
+        pubSettings.FileName = sFile
+        Using frm As New frmMemo
+            frm.Show()
+            frm.txtNewMemo.Text = "Replenisher changed"
+            frm.btnEnter.PerformClick()
+            frm.ListViewMemos.Items(0).Selected = True
+            frm.txtNewMemo.Text = "Replenisher and starter changed"
+            frm.btnEnter.PerformClick()
+            Assert.Equal("Replenisher and starter changed", frm.ListViewMemos.Items(0).SubItems(1).Text)
+            frm.ListViewMemos.Items(0).Selected = True
+            frm.btnRemove.PerformClick()
+            Assert.Equal(0, frm.ListViewMemos.Items.Count)
+        End Using
+        Assert.Equal(0, New DataMemo(pubSettings.FileName).Memos().Rows.Count)
+    End Sub
+End Class
