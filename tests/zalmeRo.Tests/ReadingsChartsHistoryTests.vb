@@ -1,0 +1,118 @@
+Imports Xunit
+Imports zalmeRo
+Imports QCAims.QCAims
+
+''' <summary>Readings, status, charts, comments and history (Lab Status grid, chart and history windows).</summary>
+Public Class ReadingsChartsHistoryTests
+
+    ''' <summary>A lab file with one C-41 film line (equipment 1, strip 1) and its aim: every step 20 over the previous.</summary>
+    Private Function LabWithAim() As Integer
+        CleanSettingsFolder()
+        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        pubSettings.FileName = FreshTemplate()
+        pubDataConnect = New DataConnect(pubSettings.FileName)
+        Dim sFile As String = pubSettings.FileName
+        Assert.True(New DataEquipment(sFile).AddEquipment("Film line", "Minilab film processor", "C-41", "N", 1))
+        Dim myAims As New StepAims(sFile)
+        Dim tAim As DataTable = myAims.newAimTable(1)
+        For Each r As DataRow In tAim.Rows
+            For Each sCol As String In New String() {"Red", "Green", "Blue"}
+                r(sCol) = 20
+            Next
+        Next
+        Dim iAim As Integer = myAims.updateAim(tAim, 0, "C41 aim", "C41-1", 1, 1, 0, Nothing, 0, Now.AddYears(1), "")
+        Assert.True(New EquipmentAims(sFile).UpdateAddShareTable(1, "N", "C-41 Control Strip", 1, iAim, 1))
+        Return iAim
+    End Function
+
+    ''' <summary>Reads a strip of three steps (R, G, B the same in each step), saves it and returns its id.</summary>
+    Private Function SaveReading(ByVal iAim As Integer, ByVal dDate As Date, ByVal ParamArray iSteps() As Integer) As dataInput1
+        Dim myInput As dataInput1 = Score(iAim, iSteps)
+        myInput.datetime = dDate
+        Assert.True(myInput.DataSave(0))
+        Return myInput
+    End Function
+
+    ''' <summary>Calculates a strip of three steps (R, G, B the same in each step) as the input form does.</summary>
+    Private Function Score(ByVal iAim As Integer, ByVal iSteps() As Integer) As dataInput1
+        Dim myInput As New dataInput1(pubSettings.FileName, 1, 1, iAim)
+        Dim tResults As DataTable = myInput.Results ' the input form's result grid is bound first
+        For r As Integer = 0 To 2
+            For Each sCol As String In New String() {"Red", "Green", "Blue"}
+                myInput.Inputs.Rows(r)(sCol) = iSteps(r)
+            Next
+        Next
+        myInput.CalculateResults()
+        Return myInput
+    End Function
+
+    <Fact>
+    Public Sub ReadingIsScoredSavedAndGivesTheEquipmentStatus()
+        Dim iAim As Integer = LabWithAim()
+        ' D-min 22 (+2), LD-Dmin 26 (+6: past the action limit 5), HD-LD 20 (0).
+        Dim myInput As dataInput1 = SaveReading(iAim, #3/1/2020 10:00:00 AM#, 22, 48, 68)
+        Assert.Equal(New Object() {2, 2, 2}, myInput.Results.Rows(0).ItemArray.Skip(2).ToArray())
+        Assert.Equal(1S, myInput.status)
+        Assert.Equal(24S, myInput.score)
+        Dim myStatus As New MainData.Status(1, 1)
+        Assert.Equal(1S, myStatus.m)
+        Assert.Equal(1, myStatus.Monitors)
+        Assert.Equal(#3/1/2020 10:00:00 AM#, myStatus.LastDate.Value)
+        Dim rw As dsMain.MainRow = New MainData.DataMain(pubSettings.FileName).MainDataTable()(0)
+        Assert.Equal(1S, rw.Status)
+        Assert.Equal(1, rw.Monitors)
+    End Sub
+
+    <Fact>
+    Public Sub StatusAndScoreFollowTheStepLimits()
+        Dim iAim As Integer = LabWithAim()
+        ' Within the action limits: OK, the score sums the absolute deviations (2+2+2, 4+4+4, 1+1+1).
+        Dim myInput As dataInput1 = Score(iAim, New Integer() {22, 46, 67})
+        Assert.Equal(0S, myInput.status)
+        Assert.Equal(21S, myInput.score)
+        ' D-min 14 (-6) is below the lower control limit -5.
+        Assert.Equal(2S, Score(iAim, New Integer() {14, 34, 54}).status)
+        ' A step with no limits (all zero) marks the reading 99 and is left out of the score.
+        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & pubSettings.FileName & """ ""UPDATE ProcessLimits SET UControl=0, UAction=0, LAction=0, LControl=0 WHERE ControlStripID=1 AND Step=3""") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        myInput = Score(iAim, New Integer() {22, 46, 67})
+        Assert.Equal(99S, myInput.status)
+        Assert.Equal(18S, myInput.score)
+    End Sub
+
+    <Fact>
+    Public Sub ChartPlotsEachReadingWithItsCommentAndAim()
+        Dim iAim As Integer = LabWithAim()
+        SaveReading(iAim, #3/1/2020#, 22, 48, 68)
+        Dim iMon As Integer = SaveReading(iAim, #3/2/2020#, 19, 39, 59).resultsSourceID
+        Dim myComment As New CommentInput(pubSettings.FileName, iMon)
+        myComment.Comment = "new developer"
+        Dim myChart As New DataChart(pubSettings.FileName, "LD-Dmin", 1, 1, 2)
+        Assert.Equal(3, myChart.RecordCount)
+        Dim dt As ChartPlotY55.DataSetY55.DataTableY55DataTable = myChart(0, 10)
+        Assert.Equal(6, dt(0).RPoint)
+        Assert.Equal(0, dt(1).RPoint)
+        Assert.Equal("new developer", myChart.comment(1))
+        Assert.Equal(iMon, myChart.MonID(1))
+        Assert.Equal(20, myChart.ChartAims(1))
+    End Sub
+
+    <Fact>
+    Public Sub HistoryListsReadingsThatAreEditedRecalculatedAndDeleted()
+        Dim iAim As Integer = LabWithAim()
+        SaveReading(iAim, #3/1/2020#, 22, 48, 68)
+        Dim iMon As Integer = SaveReading(iAim, #3/2/2020#, 19, 39, 59).resultsSourceID
+        ' Edit: the second reading loaded, its D-min read again as 30 (+10, past the control limit 5).
+        Dim myEdit As New dataInput1(pubSettings.FileName, 1, iMon, True)
+        myEdit.Inputs.Rows(0)("Red") = 30
+        myEdit.CalculateResults()
+        Assert.True(myEdit.DataSave(iMon))
+        Assert.Equal(2S, New MainData.Status(1, 1).m)
+        Dim myHistory As New QCHistory.DataHistory(1, 1, True, pubSettings.FileName)
+        Assert.Equal(2, myHistory.GetData.Tables("DEVI").Rows.Count)
+        Assert.Equal(1, myHistory.DeleteRecord(iMon))
+        Assert.Equal(1, New QCHistory.DataHistory(1, 1, True, pubSettings.FileName).GetData.Tables("DEVI").Rows.Count)
+        Assert.Equal(1S, New MainData.Status(1, 1).m)
+    End Sub
+End Class
