@@ -237,7 +237,7 @@ Public Class cUpgrade
 
             RaiseEvent Status(45, "Converting aims.....")
             hashAimsSourceID = New convHashTable
-            If convAimsSourceV2(hashAimsSourceID, hashRefs, hashFactors, hashAdjustment) Then Return False
+            If Not convAimsSourceV2(hashAimsSourceID, hashRefs, hashFactors, hashAdjustment) Then Return False
             ' The aims rows come after AimsSource because they translate AimsSourceID through
             ' the map just filled.
             If Not TableUpdate("aims", hashAimsSourceID, "AimsSourceID") Then Return False
@@ -2222,6 +2222,7 @@ Public Class cUpgrade
             cmdGetIdentityID.Dispose()
         End If
 
+        Return True
     End Function
 #End Region
 #Region "Aims Pre v 2.0"
