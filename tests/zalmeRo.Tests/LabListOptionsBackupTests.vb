@@ -90,11 +90,12 @@ Public Class LabListOptionsBackupTests
         FreshMachine()
         Dim sOne As String = NewLabFile("Lab One", "L1")
         Dim sTwo As String = NewLabFile("Lab Two", "L2")
-        ' As AddFileToList adds each new lab file.
+        ' As frmFile's Add existing file (behind the multi-lab licence) checks and adds each file.
         Dim myLabs As New cLabSettings.QCLabGroups.LabsList
         For Each sFile As String In New String() {sTwo, sOne}
             Dim myDetails As New DataLabDetails(New DataConnect(sFile).oleConnection)
             Assert.True(myDetails.OpenLabData())
+            Assert.True(New cFileCheck().FileCheck(New DataConnect(sFile).oleConnection))
             Assert.True(myLabs.AddLab2List(myDetails.LabID, myDetails.LabName, sFile, ""))
         Next
         myLabs.SaveLabSettings()
@@ -140,6 +141,7 @@ Public Class LabListOptionsBackupTests
         Assert.False(Global.zalmeRo.My.MySettings.Default.confirmWeb)
         ' With confirmation off, the Internet jobs go ahead without asking.
         Assert.True(Global.zalmeRo.My.MyProject.Application.Item("Updates"))
+        Global.zalmeRo.My.MySettings.Default.Reload()
     End Sub
 
     <Fact>
