@@ -599,7 +599,7 @@ Public Class frmHistory
 
                 ' Every column overwrites nHeight. The last column's header height plus 11 then
                 ' sets the height of the header band and of every printed row.
-                nHeight = CType(e.Graphics.MeasureString(oColumn.HeaderText, oColumn.InheritedStyle.Font, nWidth).Height + 11, Int16)
+                nHeight = CType(e.Graphics.MeasureString(oColumn.HeaderText, oColumn.HeaderCell.InheritedStyle.Font, nWidth).Height + 11, Int16)
 
                 oColumnLefts.Add(nLeft)
                 oColumnWidths.Add(nWidth)
@@ -640,7 +640,7 @@ Public Class frmHistory
 
                         e.Graphics.FillRectangle(New SolidBrush(Drawing.Color.LightGray), New Rectangle(CType(oColumnLefts(i), Int32), nTop, CType(oColumnWidths(i), Int32), nHeight))
                         e.Graphics.DrawRectangle(Pens.Black, New Rectangle(CType(oColumnLefts(i), Int32), nTop, CType(oColumnWidths(i), Int32), nHeight))
-                        e.Graphics.DrawString(oColumn.HeaderText, oColumn.InheritedStyle.Font, New SolidBrush(oColumn.InheritedStyle.ForeColor), New RectangleF(CType(oColumnLefts(i), Single), nTop, CType(oColumnWidths(i), Single), nHeight), oStringFormat)
+                        e.Graphics.DrawString(oColumn.HeaderText, oColumn.HeaderCell.InheritedStyle.Font, New SolidBrush(oColumn.HeaderCell.InheritedStyle.ForeColor), New RectangleF(CType(oColumnLefts(i), Single), nTop, CType(oColumnWidths(i), Single), nHeight), oStringFormat)
 
                         i += 1
 
