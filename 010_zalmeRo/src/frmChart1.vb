@@ -960,6 +960,7 @@ Public Class frmChart1
         Dim border As Rectangle = New Rectangle(0, 0, iWidth - 1, IHeight - 1)
         graphicsImage.DrawRectangle(System.Drawing.Pens.Black, border)
 
+        graphicsImage.Dispose()
         Return screenImage
     End Function
 
