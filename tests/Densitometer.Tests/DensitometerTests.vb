@@ -16,20 +16,11 @@ Public Class DensitometerTests
         mySettings.Port = sDevice
         mySettings.EnableCom = True
         mySettings.AutoID = True
-        Dim myInputs As New DataTable
-        Dim myEnable As New DataTable
-        For Each sCol As String In {"Step", "Red", "Green", "Blue", "DisplayOrder"}
-            myInputs.Columns.Add(sCol, If(sCol = "Step", GetType(String), GetType(Integer)))
-            If sCol <> "Step" Then myEnable.Columns.Add(sCol, If(sCol = "DisplayOrder", GetType(Integer), GetType(Boolean)))
-        Next
-        For Each sStep As String In {"LD", "MD", "HD"}
-            myInputs.Rows.Add(sStep, DBNull.Value, DBNull.Value, DBNull.Value, myInputs.Rows.Count + 1)
-            myEnable.Rows.Add(True, True, True, myEnable.Rows.Count + 1)
-        Next
+        Dim myTables() As DataTable = StepTables("LD", "MD", "HD")
         Dim myGrid As New Global.InputGrid.InputGridCOM(mySettings)
         myForm.Controls.Add(myGrid)
         myForm.Show()
-        myGrid.Initialize(myInputs, myEnable, sNPR, "Step", 200, False)
+        myGrid.Initialize(myTables(0), myTables(1), sNPR, "Step", 200, False)
         Return myGrid
     End Function
 
@@ -59,12 +50,12 @@ Public Class DensitometerTests
         Using myForm As New Form
             Dim mySettings As Global.QCSettings.QCsettings.xmlSetting = Nothing
             Dim myGrid = OpenGrid(myForm, "P", mySettings)
-            ' 3-digit, decimal and 4-digit devices; the tag picks the column; the next step after Blue.
-            Feed("R123 G045 B067", "R1.00 B1.20", "R2006 G2106 B2206")
+            ' 3-digit, decimal and 4-digit devices (hundredths, halves rounded to even); the tag picks the column; the next step after Blue.
+            Feed("R123 G045 B067", "R1.00 B1.20", "R2006 G1235 B1245")
             WaitFor(Function() Row(myGrid, 2) <> "HD   ")
             Assert.Equal("LD 123 45 67", Row(myGrid, 0))
             Assert.Equal("MD 100  120", Row(myGrid, 1))
-            Assert.Equal("HD 201 211 221", Row(myGrid, 2))
+            Assert.Equal("HD 201 124 124", Row(myGrid, 2))
         End Using
     End Sub
 
@@ -74,34 +65,23 @@ Public Class DensitometerTests
             Dim mySettings As Global.QCSettings.QCsettings.xmlSetting = Nothing
             ' A film strip: paper tags (upper-case C M Y) mean the wrong filter set.
             Dim myGrid = OpenGrid(myForm, "N", mySettings)
-            Dim sAnswer As DialogResult = DialogResult.No
-            Dim iAsked As Integer = 0
-            Using tmrAnswer As New Timer
-                tmrAnswer.Interval = 50
-                AddHandler tmrAnswer.Tick, Sub()
-                                               For Each myBox As Form In Application.OpenForms
-                                                   If myBox.Text = "Data format" AndAlso myBox.Visible Then
-                                                       iAsked += 1
-                                                       myBox.DialogResult = sAnswer
-                                                       Exit For
-                                                   End If
-                                               Next
-                                           End Sub
-                tmrAnswer.Start()
-                Feed("C123 M045 Y067")
-                WaitFor(Function() iAsked = 1)
-                Assert.Equal(1, iAsked)
-                Assert.Equal("LD   ", Row(myGrid, 0))
+            Dim answers As New Dictionary(Of String, DialogResult) From {{"Data format", DialogResult.No}}
+            Dim asked As New List(Of String)
+            Answering(answers, Sub()
+                                   Feed("C123 M045 Y067")
+                                   WaitFor(Function() asked.Count = 1)
+                                   Assert.Equal({"Data format"}, asked)
+                                   Assert.Equal("LD   ", Row(myGrid, 0))
 
-                sAnswer = DialogResult.Yes
-                Feed("C123 M045 Y067")
-                WaitFor(Function() iAsked = 2)
-                Assert.False(mySettings.AutoID)
-                Feed("C123 M045 Y067")
-                WaitFor(Function() Row(myGrid, 0) <> "LD   ")
-                Assert.Equal(2, iAsked)
-                Assert.Equal("LD 123 45 67", Row(myGrid, 0))
-            End Using
+                                   answers("Data format") = DialogResult.Yes
+                                   Feed("C123 M045 Y067")
+                                   WaitFor(Function() asked.Count = 2)
+                                   Assert.False(mySettings.AutoID)
+                                   Feed("C123 M045 Y067")
+                                   WaitFor(Function() Row(myGrid, 0) <> "LD   ")
+                                   Assert.Equal(2, asked.Count)
+                                   Assert.Equal("LD 123 45 67", Row(myGrid, 0))
+                               End Sub, asked)
         End Using
     End Sub
 End Class

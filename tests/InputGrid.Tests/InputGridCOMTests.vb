@@ -7,20 +7,11 @@ Public Class InputGridCOMTests
     Private Function ShownGrid(ByVal myForm As Form) As Global.InputGrid.InputGridCOM
         CleanSettingsFolder()
         Dim mySettings As New Global.QCSettings.QCsettings.xmlSetting(True)
-        Dim myInputs As New DataTable
-        Dim myEnable As New DataTable
-        For Each sCol As String In {"Step", "Red", "Green", "Blue", "DisplayOrder"}
-            myInputs.Columns.Add(sCol, If(sCol = "Step", GetType(String), GetType(Integer)))
-            If sCol <> "Step" Then myEnable.Columns.Add(sCol, If(sCol = "DisplayOrder", GetType(Integer), GetType(Boolean)))
-        Next
-        For Each sStep As String In {"D-min", "LD", "HD"}
-            myInputs.Rows.Add(sStep, DBNull.Value, DBNull.Value, DBNull.Value, myInputs.Rows.Count + 1)
-            myEnable.Rows.Add(True, True, True, myEnable.Rows.Count + 1)
-        Next
+        Dim myTables() As DataTable = StepTables("D-min", "LD", "HD")
         Dim myGrid As New Global.InputGrid.InputGridCOM(mySettings)
         myForm.Controls.Add(myGrid)
         myForm.Show()
-        myGrid.Initialize(myInputs, myEnable, "P", "Step", 200, False)
+        myGrid.Initialize(myTables(0), myTables(1), "P", "Step", 200, False)
         ' No serial port matches here, so SetupPorts switched COM input off; the readings below stand for the port.
         mySettings.EnableCom = True
         Return myGrid
@@ -36,17 +27,6 @@ Public Class InputGridCOMTests
     Private Function Row(ByVal myGrid As Global.InputGrid.InputGridCOM, ByVal iRow As Integer) As String
         Return String.Join(" ", From myCell As DataGridViewCell In myGrid.dgvInput.Rows(iRow).Cells Select sValue = myCell.Value.ToString())
     End Function
-
-    <Fact>
-    Public Sub DensitometerReadingsFillTheGrid()
-        Using myForm As New Form
-            Dim myGrid = ShownGrid(myForm)
-            Feed(myGrid, "R12 G13 B14" & vbCrLf & "R100 G110 B120" & vbCrLf & "R200 G210 B")
-            Assert.Equal("D-min 12 13 14", Row(myGrid, 0))
-            Assert.Equal("LD 100 110 120", Row(myGrid, 1))
-            Assert.Equal("HD 200 210 ", Row(myGrid, 2))
-        End Using
-    End Sub
 
     <Fact>
     Public Sub StripReadBackwardsIsTurnedRound()

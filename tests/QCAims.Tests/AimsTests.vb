@@ -52,9 +52,7 @@ Public Class AimsTests
         Dim sSQL As String = "INSERT INTO Equipment (ID, Name, NPR, Enabled) VALUES (1, 'Film line', 'N', 1);" &
             " INSERT INTO EquipmentIndex (EquipmentID) VALUES (1);" &
             " INSERT INTO AimsSource (ID, Code, Aim, ControlStripID, ControlVariantID) VALUES (5, 'C41-1', 'C41 aim', 1, 1);"
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSQL & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        Sqlite(sFile, sSQL)
         Dim myEq As New EquipmentAims(sFile)
         Assert.False(myEq.isAimAssigned(1, 5))
         Assert.True(myEq.UpdateAddShareTable(1, "N", "C-41 Control Strip", 1, 5, 1))

@@ -21,9 +21,7 @@ Public Class ControlStripsTests
     <Fact>
     Public Sub HiddenStripLoadsButMissingStripIsNotValid()
         Dim sFile As String = FreshTemplate()
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & sFile & """ ""UPDATE ControlStrips SET Hidden = 1 WHERE ID = 4""") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        Sqlite(sFile, "UPDATE ControlStrips SET Hidden = 1 WHERE ID = 4")
         Assert.True(New CSSpecs(sFile, 4).valid)
         Assert.False(New CSSpecs(sFile, 0).valid)
         Assert.False(New CSSpecs(sFile, 99).valid)

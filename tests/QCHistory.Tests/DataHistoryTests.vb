@@ -16,28 +16,12 @@ Public Class DataHistoryTests
             " INSERT INTO ResultsSource (id, EquipmentID, AimsSourceID, DateTime) VALUES (2, 1, 1, '2024-03-02 10:00:00'), (1, 1, 1, '2024-03-01 10:00:00'), (3, 2, 1, '2024-03-01 11:00:00');" &
             " INSERT INTO Results (ResultsSourceID, Step, RRed, RGreen, RBlue) VALUES (1, 1, 10, 11, 12), (1, 2, 80, 81, 82), (1, 3, 200, 201, 202), (2, 1, 13, 14, 15), (2, 2, 83, 84, 85), (3, 1, 1, 1, 1);" &
             " INSERT INTO Calculations (ResultsSourceID, Step, CRed, CGreen, CBlue, DRed, DGreen, DBlue) VALUES (1, 1, 10, 11, 12, 4, 3, 0), (1, 2, 80, 81, 82, 0, 0, 0), (1, 3, 120, 120, 120, -1, -6, -11), (2, 1, 13, 14, 15, 1, 1, 1), (2, 2, 83, 84, 85, 1, 1, 1), (2, 3, 120, 120, 120, 1, 1, 1);"
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSQL & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        Sqlite(sFile, sSQL)
 
-        Dim iReported As Integer = 0
-        Dim myHistory As Global.QCHistory.DataHistory
-        Using tmrAnswer As New Timer
-            tmrAnswer.Interval = 50
-            AddHandler tmrAnswer.Tick, Sub()
-                                           For Each myBox As Form In Application.OpenForms
-                                               If myBox.Text = "Invalid data" AndAlso myBox.Visible Then
-                                                   iReported += 1
-                                                   myBox.DialogResult = DialogResult.OK
-                                                   Exit For
-                                               End If
-                                           Next
-                                       End Sub
-            tmrAnswer.Start()
-            myHistory = New Global.QCHistory.DataHistory(1, 2, True, sFile)
-        End Using
+        Dim myHistory As Global.QCHistory.DataHistory = Nothing
+        Dim asked = Answering(New Dictionary(Of String, DialogResult), Sub() myHistory = New Global.QCHistory.DataHistory(1, 2, True, sFile))
         ' The missing third step of reading 2 is reported once and left empty.
-        Assert.Equal(1, iReported)
+        Assert.Equal({"Invalid data"}, asked)
         Dim tDens As DataTable = myHistory.GetData.Tables("DENS")
         Assert.Equal({1, 2}, From r As DataRow In tDens.Rows Select CInt(r("id")))
         Assert.Equal(" 10 11 12  80 81 82  200 201 202", String.Join(" ", tDens.Rows(0).ItemArray.Skip(8)))

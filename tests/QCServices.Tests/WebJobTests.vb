@@ -12,15 +12,6 @@ Public Class WebJobTests
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:8765")
     End Sub
 
-    Private Shared Function Query(ByVal sFile As String, ByVal sSql As String) As String
-        Dim psi As New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSql & """")
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        Using p As Process = Process.Start(psi)
-            Return p.StandardOutput.ReadToEnd().Trim().Replace(vbLf, ";")
-        End Using
-    End Function
-
     <Fact>
     Public Sub GetUpdatesAddsTheServiceMasterDataToTheLabFile()
         Dim sFile As String = FreshTemplate("lab.mdb")
@@ -29,12 +20,12 @@ Public Class WebJobTests
         Assert.True(New Global.QCSettings.update(sFile).getUpdates("LAB1", "12345678", iCount, sMsg), sMsg)
         ' One strip with 2 inputs, 2 results and 2 limits, one equipment model and one process more than the template.
         Assert.Equal(9, iCount)
-        Assert.Equal("C-41 Short Strip|N", Query(sFile, "SELECT Name,NPR FROM ControlStrips WHERE [Index]=7"))
-        Assert.Equal("D-min|R;HD|R", Query(sFile, "SELECT StepName,Red FROM ProcessInputs WHERE ControlStripID=7 ORDER BY Step"))
-        Assert.Equal("R1;R2-R1", Query(sFile, "SELECT Red FROM ProcessResults WHERE ControlStripID=7 ORDER BY Step"))
-        Assert.Equal("5;10", Query(sFile, "SELECT UControl FROM ProcessLimits WHERE ControlStripID=7 ORDER BY Step"))
-        Assert.Equal("7|C-41", Query(sFile, "SELECT COUNT(*),(SELECT Process FROM EquipmentMaster WHERE Model='Dip and dunk film processor') FROM EquipmentMaster"))
-        Assert.Equal("6|N", Query(sFile, "SELECT COUNT(*),(SELECT NPR FROM Process WHERE ProcessName='ECN-2') FROM Process"))
+        Assert.Equal("C-41 Short Strip|N", Sqlite(sFile, "SELECT Name,NPR FROM ControlStrips WHERE [Index]=7"))
+        Assert.Equal("D-min|R;HD|R", Sqlite(sFile, "SELECT StepName,Red FROM ProcessInputs WHERE ControlStripID=7 ORDER BY Step"))
+        Assert.Equal("R1;R2-R1", Sqlite(sFile, "SELECT Red FROM ProcessResults WHERE ControlStripID=7 ORDER BY Step"))
+        Assert.Equal("5;10", Sqlite(sFile, "SELECT UControl FROM ProcessLimits WHERE ControlStripID=7 ORDER BY Step"))
+        Assert.Equal("7|C-41", Sqlite(sFile, "SELECT COUNT(*),(SELECT Process FROM EquipmentMaster WHERE Model='Dip and dunk film processor') FROM EquipmentMaster"))
+        Assert.Equal("6|N", Sqlite(sFile, "SELECT COUNT(*),(SELECT NPR FROM Process WHERE ProcessName='ECN-2') FROM Process"))
     End Sub
 
     <Fact>
@@ -97,7 +88,7 @@ Public Class WebJobTests
         ' A lab the service has not seen, with one equipment, one aim and two readings saved by the program.
         Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Send lab", Guid.NewGuid().ToString("N").Substring(0, 12)))
         Assert.True(New DataEquipment(sFile).AddEquipment("Proc1", "M1", "C-41", "N", 1))
-        Query(sFile, "INSERT INTO AimsSource (ID, Code, Aim, ControlStripID, ControlVariantID, ReferenceStripID, ReferenceOffsetID, AdjustmentID) VALUES (5,'C1','Aim1',1,0,0,0,0);INSERT INTO Aims (AimsSourceID, Step, Density, Red, Green, Blue) SELECT 5, Step, 100, 100, 100, 100 FROM ProcessResults WHERE ControlStripID = 1")
+        Sqlite(sFile, "INSERT INTO AimsSource (ID, Code, Aim, ControlStripID, ControlVariantID, ReferenceStripID, ReferenceOffsetID, AdjustmentID) VALUES (5,'C1','Aim1',1,0,0,0,0);INSERT INTO Aims (AimsSourceID, Step, Density, Red, Green, Blue) SELECT 5, Step, 100, 100, 100, 100 FROM ProcessResults WHERE ControlStripID = 1")
         For i As Integer = 1 To 2
             Dim myInput As New dataInput1(sFile, 1, 1, 5)
             myInput.datetime = Now.AddDays(-i)
@@ -112,7 +103,7 @@ Public Class WebJobTests
             frm.Show()
             Assert.True(frm.SendData(sFile, 0, "", False), frm.txtStatus.Text)
             Assert.Contains("Records added: 2", frm.txtStatus.Text)
-            Assert.Equal("0|2", Query(sFile, "SELECT COUNT(*),(SELECT COUNT(*) FROM ResultsSource) FROM ResultsSource WHERE DateSent IS NULL"))
+            Assert.Equal("0|2", Sqlite(sFile, "SELECT COUNT(*),(SELECT COUNT(*) FROM ResultsSource) FROM ResultsSource WHERE DateSent IS NULL"))
             frm.txtStatus.Text = ""
             Assert.True(frm.SendData(sFile, 0, "", False))
             Assert.Contains("No data to send", frm.txtStatus.Text)

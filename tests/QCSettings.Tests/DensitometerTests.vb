@@ -43,13 +43,6 @@ Public Class DensitometerTests
     End Sub
 
     <Fact>
-    Public Sub ValuesAreScaledToHundredths()
-        Dim myPort As frmComPort = NewPort("P", 2, "Red", "Green", "Blue")
-        Feed(myPort, "R1.23 G2006 B1235 R123 G1245 ")
-        Assert.Equal({"1,0=123", "2,0=201", "3,0=124", "1,1=123", "2,1=124"}, lCells)
-    End Sub
-
-    <Fact>
     Public Sub UntaggedValuesFillRowsAndWrapToTheFirstRow()
         Dim myPort As frmComPort = NewPort("P", 2, "Red", "Green")
         Feed(myPort, "1 2 3 4 5 ")

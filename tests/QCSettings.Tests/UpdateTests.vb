@@ -15,17 +15,6 @@ Public Class UpdateTests
         myTable.Rows.Add(myRow)
     End Sub
 
-    Private Shared Function Query(ByVal sFile As String, ByVal sSql As String) As String
-        Dim psi As New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSql & """")
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        Using p As Process = Process.Start(psi)
-            Dim sOut As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return sOut.Trim().Replace(vbLf, ";")
-        End Using
-    End Function
-
     <Fact>
     Public Sub MergeUpdatesLabRowsAndDropsEquipmentAndProcessesNoLongerListed()
         Dim sFile As String = FreshTemplate("lab.mdb")
@@ -51,12 +40,12 @@ Public Class UpdateTests
         Assert.Equal(14, iCount)
 
         ' A null from the service keeps a strip's value but clears an input, result or limit value.
-        Assert.Equal("C-41 new|1|0|Colour negative film process C-41", Query(sFile, "SELECT Name,Hidden,ReverseOffsets,Description FROM ControlStrips WHERE [Index]=1"))
-        Assert.Equal("1|Standard;2|Low rep", Query(sFile, "SELECT [Index],Name FROM ControlStripVariants ORDER BY [Index]"))
-        Assert.Equal("Dmin|null|R", Query(sFile, "SELECT StepName,coalesce(Density,'null'),Red FROM ProcessInputs WHERE ControlStripID=1 AND Step=1"))
-        Assert.Equal("null|G2-G1", Query(sFile, "SELECT coalesce(Red,'null'),Green FROM ProcessResults WHERE ControlStripID=1 AND Step=2"))
-        Assert.Equal("6|null", Query(sFile, "SELECT UControl,coalesce(SPREADLimit,'null') FROM ProcessLimits WHERE ControlStripID=1 AND Step=1"))
-        Assert.Equal("Minilab film processor|C-41|N", Query(sFile, "SELECT Model,Process,NPR FROM EquipmentMaster"))
-        Assert.Equal("C-41|C-41 new", Query(sFile, "SELECT ProcessName,Description FROM Process"))
+        Assert.Equal("C-41 new|1|0|Colour negative film process C-41", Sqlite(sFile, "SELECT Name,Hidden,ReverseOffsets,Description FROM ControlStrips WHERE [Index]=1"))
+        Assert.Equal("1|Standard;2|Low rep", Sqlite(sFile, "SELECT [Index],Name FROM ControlStripVariants ORDER BY [Index]"))
+        Assert.Equal("Dmin|null|R", Sqlite(sFile, "SELECT StepName,coalesce(Density,'null'),Red FROM ProcessInputs WHERE ControlStripID=1 AND Step=1"))
+        Assert.Equal("null|G2-G1", Sqlite(sFile, "SELECT coalesce(Red,'null'),Green FROM ProcessResults WHERE ControlStripID=1 AND Step=2"))
+        Assert.Equal("6|null", Sqlite(sFile, "SELECT UControl,coalesce(SPREADLimit,'null') FROM ProcessLimits WHERE ControlStripID=1 AND Step=1"))
+        Assert.Equal("Minilab film processor|C-41|N", Sqlite(sFile, "SELECT Model,Process,NPR FROM EquipmentMaster"))
+        Assert.Equal("C-41|C-41 new", Sqlite(sFile, "SELECT ProcessName,Description FROM Process"))
     End Sub
 End Class

@@ -4,13 +4,6 @@ Imports Xunit
 
 ''' <summary>The trilinear plot window (005) on a fresh lab file, as the menu item opens it.</summary>
 Public Class TrilinearTests
-    Private Sub RunSql(ByVal sFile As String, ByVal sSQL As String)
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSQL & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-            Assert.Equal(0, p.ExitCode)
-        End Using
-    End Sub
-
     Private Function Find(Of T As Control)(ByVal myForm As Form, ByVal sName As String) As T
         Return CType(myForm.Controls.Find(sName, True)(0), T)
     End Function
@@ -21,7 +14,7 @@ Public Class TrilinearTests
         ' The strip list comes from the master file beside the program.
         File.Copy(FreshTemplate(), Path.Combine(New ApplicationServices.ApplicationBase().Info.DirectoryPath, "QMMaster220.mdb"), True)
         ' Two paper lines and a film line; the paper line A has an older and a newer result of the RA-4 strip (2).
-        RunSql(sFile, "INSERT INTO Equipment (ID, Name, NPR, Enabled) VALUES (1, 'Line A', 'P', 1), (2, 'Line B', 'P', 1), (3, 'Film', 'N', 1);" &
+        Sqlite(sFile, "INSERT INTO Equipment (ID, Name, NPR, Enabled) VALUES (1, 'Line A', 'P', 1), (2, 'Line B', 'P', 1), (3, 'Film', 'N', 1);" &
             " INSERT INTO AimsSource (ID, Code, ControlStripID) VALUES (1, 'RA4-1', 2), (2, 'C41-1', 1);" &
             " INSERT INTO ResultsSource (id, EquipmentID, AimsSourceID, DateTime) VALUES (1, 1, 1, '2024-03-01 10:00:00'), (2, 1, 1, '2024-03-02 10:00:00'), (3, 2, 1, '2024-03-01 12:00:00'), (4, 3, 2, '2024-03-02 12:00:00');" &
             " INSERT INTO Calculations (ResultsSourceID, Step, DRed, DGreen, DBlue) VALUES (1, 2, 9, 9, 9), (2, 1, 1, 1, 1), (2, 2, 4, -3, 2), (3, 2, -5, 6, 1), (4, 2, 7, 7, 7);")

@@ -37,4 +37,32 @@ Public Module TestFiles
         Directory.CreateDirectory(sDir)
         Return sDir
     End Function
+
+    ''' <summary>Runs SQL on a lab file with sqlite3 (it must succeed); returns what it prints, rows joined by ";".</summary>
+    Public Function Sqlite(ByVal sFile As String, ByVal sSql As String) As String
+        Dim psi As New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSql & """")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Using p As Process = Process.Start(psi)
+            Dim sOut As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New IOException("sqlite3 failed on: " & sSql)
+            Return sOut.Trim().Replace(vbLf, ";")
+        End Using
+    End Function
+
+    ''' <summary>The input and enable tables of a strip reading grid (Step, Red, Green, Blue), as frmDensInput binds them.</summary>
+    Public Function StepTables(ByVal ParamArray sSteps() As String) As DataTable()
+        Dim myInputs As New DataTable
+        Dim myEnable As New DataTable
+        For Each sCol As String In {"Step", "Red", "Green", "Blue", "DisplayOrder"}
+            myInputs.Columns.Add(sCol, If(sCol = "Step", GetType(String), GetType(Integer)))
+            If sCol <> "Step" Then myEnable.Columns.Add(sCol, If(sCol = "DisplayOrder", GetType(Integer), GetType(Boolean)))
+        Next
+        For Each sStep As String In sSteps
+            myInputs.Rows.Add(sStep, DBNull.Value, DBNull.Value, DBNull.Value, myInputs.Rows.Count + 1)
+            myEnable.Rows.Add(True, True, True, myEnable.Rows.Count + 1)
+        Next
+        Return {myInputs, myEnable}
+    End Function
 End Module

@@ -4,27 +4,11 @@ Imports zalmeRo
 ''' <summary>Chart preferences (Chart > Preferences) and adjustment factors (Setup > Aims > Adjustment factors).</summary>
 Public Class ChartAdjustmentTests
 
-    Private Function FreshLab() As String
-        CleanSettingsFolder()
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
-        pubSettings.FileName = FreshTemplate()
-        pubDataConnect = New DataConnect(pubSettings.FileName)
-        Return pubSettings.FileName
-    End Function
-
     <Fact>
     Public Sub ChartPreferencesRedrawTheChartWithFewerPoints()
-        Dim sFile As String = FreshLab()
-        Assert.True(New DataEquipment(sFile).AddEquipment("Proc1", "M1", "C-41", "N", 1))
+        FreshLab()
         ' 12 readings of the C-41 strip (csid 1, result steps 1-3) on equipment 1.
-        Dim sb As New System.Text.StringBuilder("INSERT INTO AimsSource (ID, Code, Aim, ControlStripID) VALUES (5,'C1','Aim1',1);")
-        For i As Integer = 1 To 12
-            sb.Append("INSERT INTO ResultsSource (id, EquipmentID, AimsSourceID, DateTime, Status, Score) VALUES (" & i & ",1,5,'2020-03-" & i.ToString("00") & " 10:00:00',1,80);")
-            sb.Append("INSERT INTO Calculations (ResultsSourceID, Step, DDensity, DRed, DGreen, DBlue) SELECT " & i & ", Step, 1, 2, 3, 4 FROM ProcessResults WHERE ControlStripID = 1;")
-        Next
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sb.ToString & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        AddChartReadings(12)
         Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
             chart.Show()
             ' 12 readings and a blank row, 10 points a page: the scroll bar reaches record 2.

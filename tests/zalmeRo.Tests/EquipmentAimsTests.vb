@@ -5,14 +5,6 @@ Imports zalmeRo
 ''' <summary>Equipment setup (Setup > Equipment) and the aims wizard (Setup > Aims, the Lab Status grid's Aim column).</summary>
 Public Class EquipmentAimsTests
 
-    Private Function FreshLab() As String
-        CleanSettingsFolder()
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
-        pubSettings.FileName = FreshTemplate()
-        pubDataConnect = New DataConnect(pubSettings.FileName)
-        Return pubSettings.FileName
-    End Function
-
     ''' <summary>Types iVal into a grid cell as a user does: edit, then move on.</summary>
     Private Sub TypeCell(ByVal dgv As DataGridView, ByVal iRow As Integer, ByVal iCol As Integer, ByVal iVal As Integer)
         dgv.CurrentCell = dgv.Rows(iRow).Cells(iCol)

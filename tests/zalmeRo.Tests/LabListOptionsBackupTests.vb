@@ -9,87 +9,32 @@ Imports QCAims.QCAims
 Public Class LabListOptionsBackupTests
 
     ''' <summary>A fresh machine after the start-up licence check (a trial: this site's register code is set).</summary>
-    Private Sub FreshMachine()
-        CleanSettingsFolder()
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
-        myLabList = Nothing
+    Private Sub TrialMachine()
+        FreshMachine()
         Call New QCRegister.clsRegister().verifyRegistration("")
     End Sub
 
-    ''' <summary>A lab file as frmNewFile makes it: the template copied, its lab row and this site's register code.</summary>
-    Private Function NewLabFile(ByVal sLab As String, ByVal sLabID As String) As String
-        Dim sFile As String = FreshTemplate(sLab & ".mdb")
-        Dim myConnect As New DataConnect(sFile)
-        Assert.True(New DataLabDetails(myConnect.oleConnection).NewLab(sLab, sLabID))
-        Dim myVersion As New dataVersion(myConnect.oleConnection)
-        myVersion.Register = pubSettings.RegCode
-        Return sFile
-    End Function
-
-    ''' <summary>A fresh machine with one open lab that has a C-41 film line, its aim and readings on the given dates.</summary>
+    ''' <summary>A trial machine with one open lab that has a C-41 film line, its aim and readings on the given dates.</summary>
     Private Function LabWithReadings(ByVal ParamArray dDates() As Date) As String
-        FreshMachine()
-        pubSettings.FileName = NewLabFile("Lab One", "L1")
+        TrialMachine()
+        pubSettings.FileName = NewLabFile("Lab One", "L1", pubSettings.RegCode)
         pubDataConnect = New DataConnect(pubSettings.FileName)
-        Dim sFile As String = pubSettings.FileName
-        Assert.True(New DataEquipment(sFile).AddEquipment("Film line", "Minilab film processor", "C-41", "N", 1))
-        Dim myAims As New StepAims(sFile)
-        Dim tAim As DataTable = myAims.newAimTable(1)
-        For Each r As DataRow In tAim.Rows
-            For Each sCol As String In New String() {"Red", "Green", "Blue"}
-                r(sCol) = 20
-            Next
-        Next
-        Dim iAim As Integer = myAims.updateAim(tAim, 0, "C41 aim", "C41-1", 1, 1, 0, Nothing, 0, Now.AddYears(1), "")
-        Assert.True(New EquipmentAims(sFile).UpdateAddShareTable(1, "N", "C-41 Control Strip", 1, iAim, 1))
+        Dim iAim As Integer = AddFilmLineWithAim()
         For Each dDate As Date In dDates
-            ' As frmDensInput: the result grids are bound before the strip is read and calculated.
-            Dim myInput As New dataInput1(sFile, 1, 1, iAim)
-            Assert.NotNull(myInput.Calculations)
-            Assert.NotNull(myInput.Results)
-            For r As Integer = 0 To 2
-                For Each sCol As String In New String() {"Red", "Green", "Blue"}
-                    myInput.Inputs.Rows(r)(sCol) = 20 * (r + 1)
-                Next
-            Next
-            myInput.CalculateResults()
-            myInput.datetime = dDate
-            Assert.True(myInput.DataSave(0))
+            SaveReading(iAim, dDate, 20, 40, 60)
         Next
-        Return sFile
+        Return pubSettings.FileName
     End Function
 
     Private Function Count(ByVal sFile As String, ByVal sSql As String) As Integer
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & sFile & """ """ & sSql & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Return CInt(p.StandardOutput.ReadToEnd())
-        End Using
-    End Function
-
-    ''' <summary>Runs the action while message boxes are answered by caption (OK for captions not listed); returns the captions asked.</summary>
-    Private Function Answering(ByVal answers As Dictionary(Of String, DialogResult), ByVal action As Action) As List(Of String)
-        Dim asked As New List(Of String)
-        Using tmrAnswer As New Timer
-            tmrAnswer.Interval = 50
-            AddHandler tmrAnswer.Tick, Sub()
-                                           For Each myBox As Form In Application.OpenForms
-                                               If myBox.GetType().Name = "MessageBoxForm" AndAlso myBox.Visible AndAlso myBox.DialogResult = DialogResult.None Then
-                                                   asked.Add(myBox.Text)
-                                                   myBox.DialogResult = If(answers.ContainsKey(myBox.Text), answers(myBox.Text), DialogResult.OK)
-                                                   Exit For
-                                               End If
-                                           Next
-                                       End Sub
-            tmrAnswer.Start()
-            action()
-        End Using
-        Return asked
+        Return CInt(Sqlite(sFile, sSql))
     End Function
 
     <Fact>
     Public Sub ManageLabsListsRemovesAndOpensLabsAndTheLabsMenuFindsTheirFiles()
-        FreshMachine()
-        Dim sOne As String = NewLabFile("Lab One", "L1")
-        Dim sTwo As String = NewLabFile("Lab Two", "L2")
+        TrialMachine()
+        Dim sOne As String = NewLabFile("Lab One", "L1", pubSettings.RegCode)
+        Dim sTwo As String = NewLabFile("Lab Two", "L2", pubSettings.RegCode)
         ' As frmFile's Add existing file (behind the multi-lab licence) checks and adds each file.
         Dim myLabs As New cLabSettings.QCLabGroups.LabsList
         For Each sFile As String In New String() {sTwo, sOne}
@@ -126,7 +71,7 @@ Public Class LabListOptionsBackupTests
 
     <Fact>
     Public Sub OptionsStoreAutoSendItsTimeAndInternetConfirmation()
-        FreshMachine()
+        TrialMachine()
         Global.zalmeRo.My.MySettings.Default.confirmWeb = True
         Using frm As New frmOptions
             frm.Show()
@@ -159,8 +104,7 @@ Public Class LabListOptionsBackupTests
     <Fact>
     Public Sub RefreshRebuildsTheOpenLabInTheLatestFormatAndKeepsTheOldFile()
         Dim sFile As String = LabWithReadings(#3/1/2020#, #3/2/2020#)
-        ' The template beside the program, as the build puts it beside zalmeRo.exe.
-        File.Copy(FreshTemplate(), Path.Combine(Global.zalmeRo.My.MyProject.Application.Info.DirectoryPath, "QMMaster220.mdb"), True)
+        TemplateBesideProgram()
         Using frm As New frmUpdate
             frm.Show()
             Dim asked = Answering(New Dictionary(Of String, DialogResult) From {{"Upgrade", DialogResult.Yes}}, Sub() frm.btnRefresh.PerformClick())

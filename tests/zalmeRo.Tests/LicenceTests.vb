@@ -6,8 +6,7 @@ Imports zalmeRo.QCRegister
 Public Class LicenceTests
 
     Private Function FreshSettings() As clsRegister
-        CleanSettingsFolder()
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        FreshMachine()
         Return New clsRegister
     End Function
 

@@ -17,8 +17,7 @@ Public Class PluginPrintTests
 
     <Fact>
     Public Sub ExamplePluginItemIsAddedBelowItsLevelAndRuns()
-        CleanSettingsFolder()
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        FreshMachine()
         ' The plugins folder beside the program that runs, here the test runner.
         Dim sPlugins As String = Path.Combine(Application.StartupPath, "plugins")
         Directory.CreateDirectory(sPlugins)
@@ -53,19 +52,8 @@ Public Class PluginPrintTests
 
     <Fact>
     Public Sub PrintingAChartLeavesAOnePagePdf()
-        CleanSettingsFolder()
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
-        pubSettings.FileName = FreshTemplate()
-        pubDataConnect = New DataConnect(pubSettings.FileName)
-        Assert.True(New DataEquipment(pubSettings.FileName).AddEquipment("Proc1", "M1", "C-41", "N", 1))
-        Dim sb As New System.Text.StringBuilder("INSERT INTO AimsSource (ID, Code, Aim, ControlStripID) VALUES (5,'C1','Aim1',1);")
-        For i As Integer = 1 To 3
-            sb.Append("INSERT INTO ResultsSource (id, EquipmentID, AimsSourceID, DateTime, Status, Score) VALUES (" & i & ",1,5,'2020-03-0" & i & " 10:00:00',1,80);")
-            sb.Append("INSERT INTO Calculations (ResultsSourceID, Step, DDensity, DRed, DGreen, DBlue) SELECT " & i & ", Step, 1, 2, 3, 4 FROM ProcessResults WHERE ControlStripID = 1;")
-        Next
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & pubSettings.FileName & """ """ & sb.ToString & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        FreshLab()
+        AddChartReadings(3)
         ' The PDF queue (stubs/printer) writes each job into this folder.
         Dim sPdfDir As String = If(Environment.GetEnvironmentVariable("ZALMERO_PDF_DIR"), "/tmp/zalmeRo-pdf")
         Process.Start("bash", """" & Path.Combine(RepoRoot(), "stubs", "printer", "start") & """").WaitForExit()

@@ -5,45 +5,10 @@ Imports QCAims.QCAims
 ''' <summary>Readings, status, charts, comments and history (Lab Status grid, chart and history windows).</summary>
 Public Class ReadingsChartsHistoryTests
 
-    ''' <summary>A lab file with one C-41 film line (equipment 1, strip 1) and its aim: every step 20 over the previous.</summary>
+    ''' <summary>A fresh lab file with one C-41 film line and its aim.</summary>
     Private Function LabWithAim() As Integer
-        CleanSettingsFolder()
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
-        pubSettings.FileName = FreshTemplate()
-        pubDataConnect = New DataConnect(pubSettings.FileName)
-        Dim sFile As String = pubSettings.FileName
-        Assert.True(New DataEquipment(sFile).AddEquipment("Film line", "Minilab film processor", "C-41", "N", 1))
-        Dim myAims As New StepAims(sFile)
-        Dim tAim As DataTable = myAims.newAimTable(1)
-        For Each r As DataRow In tAim.Rows
-            For Each sCol As String In New String() {"Red", "Green", "Blue"}
-                r(sCol) = 20
-            Next
-        Next
-        Dim iAim As Integer = myAims.updateAim(tAim, 0, "C41 aim", "C41-1", 1, 1, 0, Nothing, 0, Now.AddYears(1), "")
-        Assert.True(New EquipmentAims(sFile).UpdateAddShareTable(1, "N", "C-41 Control Strip", 1, iAim, 1))
-        Return iAim
-    End Function
-
-    ''' <summary>Reads a strip of three steps (R, G, B the same in each step), saves it and returns its id.</summary>
-    Private Function SaveReading(ByVal iAim As Integer, ByVal dDate As Date, ByVal ParamArray iSteps() As Integer) As dataInput1
-        Dim myInput As dataInput1 = Score(iAim, iSteps)
-        myInput.datetime = dDate
-        Assert.True(myInput.DataSave(0))
-        Return myInput
-    End Function
-
-    ''' <summary>Calculates a strip of three steps (R, G, B the same in each step) as the input form does.</summary>
-    Private Function Score(ByVal iAim As Integer, ByVal iSteps() As Integer) As dataInput1
-        Dim myInput As New dataInput1(pubSettings.FileName, 1, 1, iAim)
-        Dim tResults As DataTable = myInput.Results ' the input form's result grid is bound first
-        For r As Integer = 0 To 2
-            For Each sCol As String In New String() {"Red", "Green", "Blue"}
-                myInput.Inputs.Rows(r)(sCol) = iSteps(r)
-            Next
-        Next
-        myInput.CalculateResults()
-        Return myInput
+        FreshLab()
+        Return AddFilmLineWithAim()
     End Function
 
     <Fact>
@@ -73,9 +38,7 @@ Public Class ReadingsChartsHistoryTests
         ' D-min 14 (-6) is below the lower control limit -5.
         Assert.Equal(2S, Score(iAim, New Integer() {14, 34, 54}).status)
         ' A step with no limits (all zero) marks the reading 99 and is left out of the score.
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & pubSettings.FileName & """ ""UPDATE ProcessLimits SET UControl=0, UAction=0, LAction=0, LControl=0 WHERE ControlStripID=1 AND Step=3""") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        Sqlite(pubSettings.FileName, "UPDATE ProcessLimits SET UControl=0, UAction=0, LAction=0, LControl=0 WHERE ControlStripID=1 AND Step=3")
         myInput = Score(iAim, New Integer() {22, 46, 67})
         Assert.Equal(99S, myInput.status)
         Assert.Equal(18S, myInput.score)

@@ -10,57 +10,20 @@ Public Class StartAndLabFileTests
 
     ''' <summary>A fresh machine (settings, template beside zalmeRo.exe) and a lab file made as frmNewFile makes it.</summary>
     Private Function NewLab(ByVal sLab As String, ByVal sRegCode As String) As String
-        CleanSettingsFolder()
-        Dim sTemplate As String = FreshTemplate()
-        File.Copy(sTemplate, Path.Combine(Global.zalmeRo.My.MyProject.Application.Info.DirectoryPath, "QMMaster220.mdb"), True)
-        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
-        myLabList = Nothing
-        Dim sFile As String = Path.Combine(Path.GetDirectoryName(sTemplate), sLab & ".mdb")
-        FileCopy(sTemplate, sFile)
-        Dim myConnect As New DataConnect(sFile)
-        Assert.True(New DataLabDetails(myConnect.oleConnection).NewLab(sLab, "L1"))
-        Dim myVersion As New dataVersion(myConnect.oleConnection)
-        myVersion.Register = sRegCode
-        Return sFile
+        FreshMachine()
+        TemplateBesideProgram()
+        Return NewLabFile(sLab, "L1", sRegCode)
     End Function
-
-    ''' <summary>Runs the action while dialogs are answered: message boxes by caption (OK if not listed), other
-    ''' listed forms (input box, folder dialog) with OK, the trial About box with "Run software".</summary>
-    Private Sub Answering(ByVal answers As Dictionary(Of String, DialogResult), ByVal action As Action)
-        Using tmrAnswer As New Timer
-            tmrAnswer.Interval = 50
-            AddHandler tmrAnswer.Tick, Sub()
-                                           For Each myForm As Form In Application.OpenForms
-                                               If Not myForm.Visible OrElse Not myForm.Modal OrElse myForm.DialogResult <> DialogResult.None Then Continue For
-                                               If TypeOf myForm Is frmAbout Then
-                                                   asked.Add(myForm.Text)
-                                                   DirectCast(myForm, frmAbout).btnContinue.PerformClick()
-                                               ElseIf myForm.GetType().Name = "MessageBoxForm" Then
-                                                   asked.Add(myForm.Text)
-                                                   myForm.DialogResult = If(answers.ContainsKey(myForm.Text), answers(myForm.Text), DialogResult.OK)
-                                               ElseIf answers.ContainsKey(myForm.Text) Then
-                                                   asked.Add(myForm.Text)
-                                                   myForm.DialogResult = DialogResult.OK
-                                               Else
-                                                   Continue For
-                                               End If
-                                               Exit For
-                                           Next
-                                       End Sub
-            tmrAnswer.Start()
-            action()
-        End Using
-    End Sub
 
     ''' <summary>As MyApplication_Startup: the data version from the template, the licence check (the trial's
     ''' "Run software"), then the main window opening pubSettings.FileName.</summary>
     Private Function MainWindow(ByVal sFile As String, ByVal answers As Dictionary(Of String, DialogResult)) As MDIParentQC
         Global.zalmeRo.My.MyProject.Application.QCDataVersion = New Global.zalmeRo.My.MasterDBVersion().DataVersion
-        Answering(answers, Sub() Global.zalmeRo.My.MyProject.Application.CheckRegStartup())
+        Answering(answers, Sub() Global.zalmeRo.My.MyProject.Application.CheckRegStartup(), asked)
         Assert.True(Global.zalmeRo.My.MyProject.Application.isRegistered)
         pubSettings.FileName = sFile
         Dim frm As MDIParentQC = Nothing
-        Answering(answers, Sub() frm = New MDIParentQC)
+        Answering(answers, Sub() frm = New MDIParentQC, asked)
         Return frm
     End Function
 
@@ -105,9 +68,9 @@ Public Class StartAndLabFileTests
         Dim sFile As String = NewLab("Test Lab", "00000000")
         Assert.True(New cFileCheck().FileCheck(New DataConnect(sFile).oleConnection))
         Dim sOther As String = Path.Combine(Path.GetDirectoryName(sFile), "other.mdb")
-        Process.Start("sqlite3", """" & sOther & """ ""CREATE TABLE x (id INTEGER)""").WaitForExit()
+        Sqlite(sOther, "CREATE TABLE x (id INTEGER)")
         Dim bOK As Boolean = True
-        Answering(New Dictionary(Of String, DialogResult), Sub() bOK = New cFileCheck().FileCheck(New DataConnect(sOther).oleConnection))
+        Answering(New Dictionary(Of String, DialogResult), Sub() bOK = New cFileCheck().FileCheck(New DataConnect(sOther).oleConnection), asked)
         Assert.False(bOK)
         Assert.Equal({"Invalid file"}, asked)
     End Sub
@@ -121,7 +84,7 @@ Public Class StartAndLabFileTests
             " ALTER TABLE Equipment ADD Monitors INTEGER; ALTER TABLE Equipment ADD LastMonDate DATETIME;" &
             " INSERT INTO Equipment (Name, Model, NPR, ProcessName, Enabled, Status, Monitors) VALUES ('Film line', 'Minilab film processor', 'N', 'C-41', 1, 0, 4);" &
             " INSERT INTO LabMemo ([DateTime], Memo) VALUES ('2010-01-02 10:00:00', 'New chemistry')"
-        Process.Start("sqlite3", """" & sFile & """ """ & sSql & """").WaitForExit()
+        Sqlite(sFile, sSql)
         Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"Upgrade", DialogResult.Yes}, {"Densitometer", DialogResult.No}, {"Old Lab No aims", DialogResult.No}})
             Assert.Equal({"About", "Upgrade", "Densitometer", "Old Lab No aims"}, asked)
             Assert.Equal("zalmeRo - Old Lab", frm.Text)
@@ -139,7 +102,7 @@ Public Class StartAndLabFileTests
         Dim sFile As String = NewLab("Test Lab", "00000000")
         Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"No equipment", DialogResult.No}})
             pubSettings.DataFolder = ""
-            Answering(New Dictionary(Of String, DialogResult) From {{"Browse For Folder", DialogResult.OK}}, Sub() frm.FindFolder())
+            Answering(New Dictionary(Of String, DialogResult) From {{"Browse For Folder", DialogResult.OK}}, Sub() frm.FindFolder(), asked)
         End Using
         Assert.Equal(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "labdata"), pubSettings.DataFolder)
         Assert.True(Directory.Exists(pubSettings.DataFolder))
@@ -152,7 +115,7 @@ Public Class StartAndLabFileTests
             Assert.True(frm.OwnershipToolStripMenuItem.Available)
             Assert.Equal("87654321", pubSettings.fileCode)
             asked.Clear()
-            Answering(New Dictionary(Of String, DialogResult) From {{"Data file ownership", DialogResult.Yes}}, Sub() frm.OwnershipToolStripMenuItem.PerformClick())
+            Answering(New Dictionary(Of String, DialogResult) From {{"Data file ownership", DialogResult.Yes}}, Sub() frm.OwnershipToolStripMenuItem.PerformClick(), asked)
             Assert.Equal({"Data file ownership", "Data file ownership", "Ownership"}, asked)
         End Using
         Assert.Equal(pubSettings.RegCode, pubSettings.fileCode)
