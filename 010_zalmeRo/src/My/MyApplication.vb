@@ -65,10 +65,10 @@ Namespace My
         End Property
         Public Property AllowInternet As Boolean
             Get
-                Return My.Settings.confirmWeb
+                Return Item("")
             End Get
             Set(ByVal value As Boolean)
-                My.Settings.confirmWeb = value
+                Item("") = value
             End Set
         End Property
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
