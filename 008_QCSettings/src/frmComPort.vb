@@ -592,6 +592,8 @@ Public Class frmComPort
             Me.cbOpen.Enabled = True
             Me.btnOpen.Enabled = True
             port = cmbPorts.SelectedItem.ToString
+            ' A port chosen here makes it available again, so the setting follows the shown option.
+            enableCom = chkEnableCOM.Checked
         End If
     End Sub
 
