@@ -30,6 +30,7 @@ Module QCServices
         Dim iPort As Integer = If(args.Length > 0, CInt(args(0)), 8765)
         sStore = If(args.Length > 1, args(1), "/tmp/qcservices")
         sData = If(args.Length > 2, args(2), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
+        Directory.CreateDirectory(sStore)
         Dim myListener As New TcpListener(IPAddress.Loopback, iPort)
         myListener.Start()
         Console.WriteLine("QCServices listening on 127.0.0.1:" & iPort & ", store " & sStore)
