@@ -823,7 +823,10 @@ Public Class frmChart1
         IHeight = PrintHeight
 
         Try
-            GetImage(IHeight, iWidth, Me.ChartComment).Save(sFileName, System.Drawing.Imaging.ImageFormat.Png)
+            ' Through a managed stream: the native image library does not see MONO_IOMAP.
+            Using fs As New System.IO.FileStream(sFileName, System.IO.FileMode.Create)
+                GetImage(IHeight, iWidth, Me.ChartComment).Save(fs, System.Drawing.Imaging.ImageFormat.Png)
+            End Using
         Catch ex As Exception
             MessageBox.Show("ERROR: CH00922", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally

@@ -62,6 +62,21 @@ Public Class ReadingsChartsHistoryTests
     End Sub
 
     <Fact>
+    Public Sub SavingAChartLeavesAPngInTheDataFoldersSavedQCCharts()
+        Dim sFolder As String = IO.Path.GetDirectoryName(FreshLab())
+        pubSettings.DataFolder = sFolder
+        Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Lab", "L1"))
+        AddChartReadings(3)
+        Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
+            chart.Show()
+            ' The Save menu item is hidden below the lab-type gate; its handler saves all the same.
+            chart.SaveChartToFileToolStripMenuItem1.PerformClick()
+        End Using
+        Dim sPng As String = IO.Directory.GetFiles(IO.Path.Combine(sFolder, "SavedQCCharts"), "*.png").Single()
+        Assert.True(New IO.FileInfo(sPng).Length > 0)
+    End Sub
+
+    <Fact>
     Public Sub HistoryListsReadingsThatAreEditedRecalculatedAndDeleted()
         Dim iAim As Integer = LabWithAim()
         SaveReading(iAim, #3/1/2020#, 22, 48, 68)
