@@ -20,9 +20,10 @@ Module Labs
         Return pubSettings.FileName
     End Function
 
-    ''' <summary>The template beside the program, as the build puts it beside zalmeRo.exe.</summary>
+    ''' <summary>The template beside the program, as the build puts it beside zalmeRo.exe. (Not through
+    ''' My.Application.Info: read first from here, it would describe this assembly, version included, to the program.)</summary>
     Sub TemplateBesideProgram()
-        File.Copy(FreshTemplate(), Path.Combine(Global.zalmeRo.My.MyProject.Application.Info.DirectoryPath, "QMMaster220.mdb"), True)
+        File.Copy(FreshTemplate(), Path.Combine(Path.GetDirectoryName(GetType(MDIParentQC).Assembly.Location), "QMMaster220.mdb"), True)
     End Sub
 
     ''' <summary>A lab file as frmNewFile makes it: the template copied, its lab row and the register code.</summary>
