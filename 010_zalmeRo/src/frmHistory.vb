@@ -609,7 +609,7 @@ Public Class frmHistory
 
         End If
 
-        Do While Me.nRowPos < dgvHistory.Rows.Count - 1
+        Do While Me.nRowPos < dgvHistory.Rows.Count
 
             Dim oRow As DataGridViewRow = dgvHistory.Rows(Me.nRowPos)
 
@@ -713,7 +713,7 @@ Public Class frmHistory
     ''' 31 pixels below.
     ''' </summary>
     Private Sub DrawFooter(ByVal e As PrintPageEventArgs, ByVal RowsPerPage As Int32)
-        Dim sPageNo As String = Me.nPageNo.ToString + " of " + (Math.Ceiling(dgvHistory.Rows.Count / RowsPerPage) - 1).ToString
+        Dim sPageNo As String = Me.nPageNo.ToString + " of " + Math.Ceiling(dgvHistory.Rows.Count / RowsPerPage).ToString
         e.Graphics.DrawString(printUserName, Me.dgvHistory.Font, Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(sPageNo, Me.dgvHistory.Font, e.MarginBounds.Width).Width), e.MarginBounds.Top + e.MarginBounds.Height + 7)
 
         ' Print Time
