@@ -588,6 +588,13 @@ Public Class frmHistory
         Dim nWidth, i, nRowsPerPage As Int16
         Dim nTop As Int16 = CShort(e.MarginBounds.Top)
         Dim nLeft As Int16 = CShort(e.MarginBounds.Left)
+        ' Mono's printer Graphics places text in points whatever the page unit, but lines and the clip of a text's
+        ' layout box in the page unit (1/100 inch): there the page is drawn in points scaled to 1/100 inch. The scale
+        ' is set, not added, as Mono keeps one Graphics for all pages of a job.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+        End If
 
         If Me.nPageNo = 1 Then
 
