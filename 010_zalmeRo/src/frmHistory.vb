@@ -588,6 +588,13 @@ Public Class frmHistory
         Dim nWidth, i, nRowsPerPage As Int16
         Dim nTop As Int16 = CShort(e.MarginBounds.Top)
         Dim nLeft As Int16 = CShort(e.MarginBounds.Left)
+        ' Mono's printer Graphics places text in points whatever the page unit, but lines and the clip of a text's
+        ' layout box in the page unit (1/100 inch): there the page is drawn in points scaled to 1/100 inch. The scale
+        ' is set, not added, as Mono keeps one Graphics for all pages of a job.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+        End If
 
         If Me.nPageNo = 1 Then
 
@@ -609,7 +616,7 @@ Public Class frmHistory
 
         End If
 
-        Do While Me.nRowPos < dgvHistory.Rows.Count - 1
+        Do While Me.nRowPos < dgvHistory.Rows.Count
 
             Dim oRow As DataGridViewRow = dgvHistory.Rows(Me.nRowPos)
 
@@ -713,7 +720,7 @@ Public Class frmHistory
     ''' 31 pixels below.
     ''' </summary>
     Private Sub DrawFooter(ByVal e As PrintPageEventArgs, ByVal RowsPerPage As Int32)
-        Dim sPageNo As String = Me.nPageNo.ToString + " of " + (Math.Ceiling(dgvHistory.Rows.Count / RowsPerPage) - 1).ToString
+        Dim sPageNo As String = Me.nPageNo.ToString + " of " + Math.Ceiling(dgvHistory.Rows.Count / RowsPerPage).ToString
         e.Graphics.DrawString(printUserName, Me.dgvHistory.Font, Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(sPageNo, Me.dgvHistory.Font, e.MarginBounds.Width).Width), e.MarginBounds.Top + e.MarginBounds.Height + 7)
 
         ' Print Time
