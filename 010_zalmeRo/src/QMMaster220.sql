@@ -276,7 +276,9 @@ INSERT INTO ControlStrips (ID, [Index], Manufacturer, NPR, Name, Description, Re
 
 INSERT INTO ControlStripVariants (ControlStripID, [Index], Name, Sort) VALUES
     (1, 1, 'Standard', 1),
-    (1, 2, 'Low replenishment', 2);
+    (1, 2, 'Low replenishment', 2),
+    (3, 3, 'Standard', 1),
+    (3, 4, 'Low replenishment', 2);
 
 -- Input steps: a non-empty channel text marks a measured channel.
 INSERT INTO ProcessInputs (ControlStripID, Step, StepName, Density, Red, Green, Blue, DisplayOrder) VALUES

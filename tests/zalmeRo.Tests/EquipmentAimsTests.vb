@@ -74,18 +74,32 @@ Public Class EquipmentAimsTests
     <Fact>
     Public Sub ChangedVariantIsSavedWithTheAim()
         Dim sFile As String = FreshLab()
+        ' An E-6 aim of the variant Standard (3), made from reference strips and correction factors.
+        Dim myRefs As New QCAims.QCAims.StepReferences(sFile)
+        Dim myOfs As New QCAims.QCAims.StepOffsets(sFile)
         Dim myAims As New QCAims.QCAims.StepAims(sFile)
-        Dim tAim As DataTable = myAims.newAimTable(1)
-        For Each row As DataRow In tAim.Rows
+        Dim tRefs As DataTable = myRefs.newRefTable(3)
+        Dim tOfs As DataTable = myOfs.newOffsetsTable(3)
+        Dim tAim As DataTable = myAims.newAimTable(3)
+        For Each row As DataRow In tRefs.Rows.Cast(Of DataRow).Concat(tOfs.Rows.Cast(Of DataRow)).Concat(tAim.Rows.Cast(Of DataRow))
             row("Red") = 100 : row("Green") = 90 : row("Blue") = 80
         Next
-        Dim iAimID As Integer = myAims.updateAim(tAim, 0, "C41", "C41", 1, 1, 0, Nothing, 0, Now.AddYears(1), "")
-        ' Change variant offers the strip's variants; the one picked is stored by the next Save aim.
-        Dim dtVariants As DataTable = New QCAims.QCAims.DataAims(sFile).getVariants(1)
-        Assert.Equal(2, dtVariants.Rows.Count)
-        myAims.updateAim(tAim, iAimID, "C41", "C41", 1, CInt(dtVariants.Rows(1)("Index")), 0, Nothing, 0, Now.AddYears(1), "")
+        Dim iAimID As Integer = myAims.updateAim(tAim, 0, "E6", "E6", 3, 3, myRefs.updateRefTable(tRefs, 0, "E6", 3), Nothing, myOfs.updateOffsetTable(tOfs, 0, "E6", 3, 3), Now.AddYears(1), "")
+        myAims.UpdateAimSteps(tAim, iAimID)
+        ' Unlocked, on the correction-factors step, Change variant offers the strip's variants; Save aim stores the one picked.
+        Using frm As New frmAimsWizard1(False, iAimID, 0)
+            frm.Show()
+            frm.chkShowDetails.Checked = True
+            frm.ToolStripButtonLock.PerformClick()
+            frm.RadioButtonCFactors.Checked = True
+            frm.ChangeVariantForSelectedAimToolStripMenuItem.PerformClick()
+            Assert.Equal(2, frm.ComboBoxVariants.Items.Count)
+            frm.ComboBoxVariants.SelectedIndex = 1
+            frm.btnSaveFactors.PerformClick()
+            frm.btnSaveAim.PerformClick()
+        End Using
         Dim myInfo As New QCAims.QCAims.AimsInfo(sFile)
-        Assert.Equal(0, myInfo.countAims("C41", 1, 1))
-        Assert.Equal(1, myInfo.countAims("C41", 1, 2))
+        Assert.Equal(0, myInfo.countAims("E6", 3, 3))
+        Assert.Equal(1, myInfo.countAims("E6", 3, 4))
     End Sub
 End Class
