@@ -12,7 +12,8 @@
 ' HttpListener matches a proxied request by its host and would have to listen on every address.
 ' It keeps what it is sent in the store folder: labs.xml (lab details: a lab it has not seen gets
 ' GetAll), results\<regCode>_<labID>.xml (results counted as added, updated or removed),
-' messages\<labID>.xml (a dsLabReturn file of LabMessages rows: sent back with the next LabStatus,
+' messages\<labID>.xml (LabMessages rows of a dsLabReturn file, in its namespace
+' http://tempuri.org/dsLabReturn.xsd as WriteXml writes it: sent back with the next LabStatus,
 ' then dropped), backup\<folder>\ (backed-up files). Master data (sqlControlStrips.xml,
 ' sqlMasterEquipment.xml, dsProcess.xml, version.xml) comes from the data folder.
 ' Usage: mono QCServices.exe [port, 8765] [store folder, /tmp/qcservices] [data folder, <exe>/data]

@@ -109,4 +109,37 @@ Public Class WebJobTests
             Assert.Contains("No data to send", frm.txtStatus.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub MessageBroughtBackBySendIsListedAndErased()
+        CleanSettingsFolder()
+        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        Dim sFile As String = FreshTemplate("messages.mdb")
+        pubSettings.FileName = sFile
+        pubDataConnect = New DataConnect(sFile)
+        Dim sLabID As String = Guid.NewGuid().ToString("N").Substring(0, 12)
+        Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Message lab", sLabID))
+        ' The service holds a message for the lab; after the trial's Run software a send brings it back.
+        Directory.CreateDirectory("/tmp/qcservices/messages")
+        File.WriteAllText("/tmp/qcservices/messages/" & sLabID & ".xml", "<dsLabReturn xmlns=""http://tempuri.org/dsLabReturn.xsd""><LabMessages><Message>Check the developer</Message><LabEquipmentID>1</LabEquipmentID>" &
+            "<DateTime>2024-03-01T10:00:00</DateTime><UserName>Agent</UserName><EquipmentName>Proc1</EquipmentName></LabMessages></dsLabReturn>")
+        Dim noAnswers As New Dictionary(Of String, Windows.Forms.DialogResult)
+        Answering(noAnswers, Sub() Global.zalmeRo.My.MyProject.Application.CheckRegStartup())
+        Using frm As New frmSendData(False)
+            frm.Show()
+            Assert.True(frm.SendData(sFile, 0, "", False), frm.txtStatus.Text)
+        End Using
+        ' The main window shows the Messages menu, its window lists the message, Erase clears them and hides the menu.
+        Dim frmMain As MDIParentQC = Nothing
+        Answering(noAnswers, Sub() frmMain = New MDIParentQC)
+        Using frmMain
+            Assert.True(frmMain.MessagesToolStripMenuItem.Visible)
+            frmMain.MessagesToolStripMenuItem.PerformClick()
+            Dim frmMsg As frmMessages = Windows.Forms.Application.OpenForms.OfType(Of frmMessages)().Single()
+            Assert.Equal("Check the developer", frmMsg.ListViewMessages.Items.Cast(Of Windows.Forms.ListViewItem)().Single().SubItems(4).Text)
+            Answering(New Dictionary(Of String, Windows.Forms.DialogResult) From {{"Delete messages", Windows.Forms.DialogResult.Yes}}, Sub() frmMsg.btnErase.PerformClick())
+            Assert.False(frmMain.MessagesToolStripMenuItem.Visible)
+            Assert.Null(New QCSettings.QCsettings.webMessages(pubSettings.settingsFolder).getWebMessages())
+        End Using
+    End Sub
 End Class
