@@ -41,7 +41,7 @@ Public Class UpdateTests
 
         ' A null from the service keeps a strip's value but clears an input, result or limit value.
         Assert.Equal("C-41 new|1|0|Colour negative film process C-41", Sqlite(sFile, "SELECT Name,Hidden,ReverseOffsets,Description FROM ControlStrips WHERE [Index]=1"))
-        Assert.Equal("1|Standard;2|Low rep", Sqlite(sFile, "SELECT [Index],Name FROM ControlStripVariants ORDER BY [Index]"))
+        Assert.Equal("1|Standard;2|Low rep", Sqlite(sFile, "SELECT [Index],Name FROM ControlStripVariants WHERE ControlStripID=1 ORDER BY [Index]"))
         Assert.Equal("Dmin|null|R", Sqlite(sFile, "SELECT StepName,coalesce(Density,'null'),Red FROM ProcessInputs WHERE ControlStripID=1 AND Step=1"))
         Assert.Equal("null|G2-G1", Sqlite(sFile, "SELECT coalesce(Red,'null'),Green FROM ProcessResults WHERE ControlStripID=1 AND Step=2"))
         Assert.Equal("6|null", Sqlite(sFile, "SELECT UControl,coalesce(SPREADLimit,'null') FROM ProcessLimits WHERE ControlStripID=1 AND Step=1"))

@@ -68,6 +68,7 @@ Public Class EquipmentAimsTests
             frm.Show()
             Assert.Equal("E6-1", frm.ListViewAims.SelectedItems(0).Text)
             Assert.True(frm.lstEquipment.GetItemChecked(0))
+            frm.btnClose.PerformClick()
         End Using
     End Sub
 
@@ -97,6 +98,7 @@ Public Class EquipmentAimsTests
             frm.ComboBoxVariants.SelectedIndex = 1
             frm.btnSaveFactors.PerformClick()
             frm.btnSaveAim.PerformClick()
+            frm.btnClose.PerformClick()
         End Using
         Dim myInfo As New QCAims.QCAims.AimsInfo(sFile)
         Assert.Equal(0, myInfo.countAims("E6", 3, 3))
