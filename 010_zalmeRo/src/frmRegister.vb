@@ -6,7 +6,7 @@ Public Class frmRegister
     Public Event RegisterUpdate()
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmRegister_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports Xunit
 Imports zalmeRo
 Imports zalmeRo.QCRegister
@@ -48,6 +49,20 @@ Public Class LicenceTests
             Assert.False(frm.btnContinue.Visible)
             frm.btnClose.PerformClick()
             Assert.False(frm.CloseMethod)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegisterCloseLeavesTheAboutBoxEnabled()
+        Dim sMessage As String = ""
+        FreshSettings().verifyRegistration(sMessage)
+        Using frm As New frmAbout(False), tmrClose As New Timer With {.Interval = 50}
+            AddHandler tmrClose.Tick, Sub() Application.OpenForms.OfType(Of frmRegister)().FirstOrDefault()?.btnClose.PerformClick()
+            frm.formMode = True
+            frm.Show()
+            tmrClose.Start()
+            frm.btnActivate.PerformClick()
+            Assert.True(frm.Enabled)
         End Using
     End Sub
 End Class
