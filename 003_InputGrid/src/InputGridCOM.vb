@@ -263,9 +263,10 @@ Public Class InputGridCOM
     ''' </summary>
     Private Sub switchCOM()
         If isLoading Then Exit Sub
+        ' Under Mono a modal box disables and then enables the whole form: the port is left as it is.
         If dgvInput.Enabled Then
-            COMSetup()
-        Else
+            If IsNothing(myComSetup) Then COMSetup()
+        ElseIf FindForm().Enabled Then
             PortClose()
 
         End If

@@ -75,12 +75,13 @@ Public Class DensitometerTests
 
                                    answers("Data format") = DialogResult.Yes
                                    Feed("C123 M045 Y067")
-                                   WaitFor(Function() asked.Count = 2)
-                                   Assert.False(mySettings.AutoID)
-                                   Feed("C123 M045 Y067")
                                    WaitFor(Function() Row(myGrid, 0) <> "LD   ")
-                                   Assert.Equal(2, asked.Count)
+                                   Assert.False(mySettings.AutoID)
                                    Assert.Equal("LD 123 45 67", Row(myGrid, 0))
+                                   Feed("C123 M045 Y067")
+                                   WaitFor(Function() Row(myGrid, 1) <> "MD   ")
+                                   Assert.Equal(2, asked.Count)
+                                   Assert.Equal("MD 123 45 67", Row(myGrid, 1))
                                End Sub, asked)
         End Using
     End Sub
