@@ -613,6 +613,7 @@ Public Class ChartY55
         'Change the graphics object to point to the new form rather than the default form
         g = Graphics.FromImage(img)
         PaintControl(False)
+        g.Dispose()
         Return img
     End Function
 

@@ -180,6 +180,7 @@ Public Class ChartLinear
 
         paintLinearControl(g, wid, ht, True)
 
+        g.Dispose()
         Return bmp
 
     End Function

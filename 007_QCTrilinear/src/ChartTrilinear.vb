@@ -204,6 +204,7 @@ Public Class ChartTrilinear
         ' draw the control is this image.
         paintTriLinearControl(gr, wid, ht, True)
 
+        gr.Dispose()
         Return img
     End Function
 #End Region
