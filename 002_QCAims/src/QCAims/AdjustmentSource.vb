@@ -114,9 +114,9 @@ Public Class AdjustmentSource
             dsAF.Connection = myConnection
             Using dt As dsOffsets.AdjustmentFactorsDataTable = dsAF.GetDataBySourceID(sourceID)
                 ' Rows are matched by position: target row r takes stored row r, so the stored
-                ' factors must come back in step order with at least as many rows as the strip has
-                ' input steps.
-                For r As Integer = 0 To dtTarget.Rows.Count - 1
+                ' factors must come back in step order; steps with no stored row are left
+                ' empty.
+                For r As Integer = 0 To Math.Min(dtTarget.Rows.Count, dt.Rows.Count) - 1
                     If dtTarget.Columns.Contains("Density") Then
                         dtTarget.Rows(r)("Density") = dt.Rows(r)("Density")
                     End If
