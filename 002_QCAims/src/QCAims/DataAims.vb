@@ -54,15 +54,16 @@ Public Class DataAims
     ''' <returns>Returns data row that contains aim data for the specified key</returns>
     Public Function AimsRow(ByVal aimsSourceID As Integer) As dsAllAims.DataTableAimsRow
 
-        Dim myAdapter As New dsAllAimsTableAdapters.DataTableAimsTableAdapter()
-        myAdapter.Connection.ConnectionString = myConnString
-        Dim myTable As dsAllAims.DataTableAimsDataTable = myAdapter.GetDataByID(aimsSourceID)
-        ' An ID with no match returns Nothing. A database error here is not caught and goes to the
-        ' caller.
-        If myTable.Rows.Count > 0 Then
-            Return CType(myTable.Rows(0), dsAllAims.DataTableAimsRow)
-        End If
-        Return Nothing
+        Using myAdapter As New dsAllAimsTableAdapters.DataTableAimsTableAdapter()
+            myAdapter.Connection.ConnectionString = myConnString
+            Dim myTable As dsAllAims.DataTableAimsDataTable = myAdapter.GetDataByID(aimsSourceID)
+            ' An ID with no match returns Nothing. A database error here is not caught and goes to the
+            ' caller.
+            If myTable.Rows.Count > 0 Then
+                Return CType(myTable.Rows(0), dsAllAims.DataTableAimsRow)
+            End If
+            Return Nothing
+        End Using
     End Function
 
     ''' <summary>
