@@ -78,8 +78,9 @@ Public Class EquipmentAims
                     Try
                         myEquipmentIndexTableAdapter.Update(equipmentIndexDataTable)
                     Catch ex As Exception
-                        ' A failed update shows A1495 and the method still returns True.
+                        ' A failed update shows A1495 and the method returns False.
                         MessageBox.Show("Error A1495", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return False
                     End Try
                 Else
                     Return False
@@ -134,8 +135,9 @@ Public Class EquipmentAims
                     Try
                         myEquipmentIndexTableAdapter.Update(myTable)
                     Catch ex As Exception
-                        ' A failed update shows A2027 and the method still returns True.
+                        ' A failed update shows A2027 and the method returns False.
                         MessageBox.Show("Error A2027", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return False
                     End Try
                 Else
                     Return False
@@ -224,7 +226,7 @@ Public Class EquipmentAims
                     myEquipmentIndexTableAdapter.Update(eqTable)
                 Catch ex As Exception
                     MessageBox.Show("Error updating aims. Error code:A1560", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    ' Unlike the remove and hide methods, a failed update here returns False.
+                    ' As in the remove and hide methods, a failed update here returns False.
                     Return False
                 End Try
             End Using
