@@ -31,10 +31,17 @@ Public Class StepAdjustments
         Dim strSQL As String
         strSQL = "SELECT ControlStripID FROM AdjustmentSource WHERE ID=" & adjID.ToString
         cmdGetCode = New OleDbCommand(strSQL, myConnection)
+        Dim drCD As OleDbDataReader
         myConnection.Open()
+        Try
+            drCD = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
+        Catch
+            myConnection.Close()
+            Throw
+        End Try
         ' CloseConnection closes myConnection with the reader, so the adapter below reopens and
         ' closes it.
-        Using drCD As OleDbDataReader = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
+        Using drCD
             Try
                 ' The last row read wins; csid stays 0 when the ID is absent.
                 While drCD.Read()
