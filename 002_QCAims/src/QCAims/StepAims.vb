@@ -166,6 +166,7 @@ Namespace QCAims
 
             If aimsourceID <> 0 Then
                 sbSQL += " WHERE aimssourceID=" & aimsourceID.ToString
+                sbSQL += " ORDER BY Step"
             End If
 
             Using adpAims As New OleDbDataAdapter()
@@ -195,7 +196,7 @@ Namespace QCAims
                     If aimTable.Columns.Contains("Density") Then
                         ' Only Density is range-checked. A value of 32000 or more returns 0 before
                         ' Aims is written, but the AimsSource row above is already saved.
-                        If CInt(aimTable.Rows(i).Item("Density")) < 32000 Then
+                        If IsDBNull(aimTable.Rows(i).Item("Density")) OrElse CInt(aimTable.Rows(i).Item("Density")) < 32000 Then
                             estrow.Item("Density") = aimTable.Rows(i).Item("Density")
                         Else
                             MessageBox.Show("Value is out of range", "Invalid data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -273,6 +274,8 @@ Namespace QCAims
                 For i = 0 To aimTable.Rows.Count - 1 Step 1
                     If irows = 0 Then
                         estrow = desttbl.NewRow()
+                        estrow.Item("AimssourceID") = aimSourceID
+                        estrow.Item("Step") = i + 1
                     Else
                         estrow = desttbl.Rows.Item(i)
                     End If
