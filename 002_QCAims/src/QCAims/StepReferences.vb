@@ -35,7 +35,14 @@ Public Class StepReferences
         myConnection.Open()
         ' CloseConnection closes myConnection when the reader is disposed, so the adapter below
         ' finds it closed and opens and closes it itself.
-        Using drCD As OleDbDataReader = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
+        Dim drCD As OleDbDataReader = Nothing
+        Try
+            drCD = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
+        Catch
+            myConnection.Close()
+            Throw
+        End Try
+        Using drCD
             Try
                 ' If several rows match, the last one read supplies csid and Code.
                 While drCD.Read()
