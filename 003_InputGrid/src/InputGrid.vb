@@ -446,6 +446,7 @@ Public Class InputGrid
             dao.SetData(DataFormats.CommaSeparatedValue, mstream)
             Clipboard.SetDataObject(dao, True)
         Catch ex As Exception
+            MessageBox.Show("Unable to copy to clipboard: " & ex.Message, "Copy", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
