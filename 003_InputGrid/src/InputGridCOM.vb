@@ -42,6 +42,7 @@ Public Class InputGridCOM
     Private Sub PortClose()
         If IsNothing(myComSetup) Then Exit Sub
         myComSetup.PortClose()
+        myComSetup.Dispose()
         myComSetup = Nothing
     End Sub
     Public Sub COMShow()
