@@ -47,7 +47,7 @@ Public Class InputGridResult
             ' grid's.
             If Not IsNothing(inputEnableResult) AndAlso Not CBool(inputEnableResult(e.RowIndex)(e.ColumnIndex - 1)) Then
                 e.CellStyle.BackColor = Color.LightGray
-            ElseIf Not IsNothing(inputLimits) AndAlso inputLimits.Length = 0 Then
+            ElseIf Not IsNothing(dgv) AndAlso (IsNothing(inputLimits) OrElse inputLimits.Length = 0) Then
                 If IsNumeric(dgv.Item(e.ColumnIndex, e.RowIndex).Value) Then
                     e.CellStyle.BackColor = Color.LightGreen
                 End If
