@@ -35,6 +35,8 @@ Public Class LabsList
                 Count = dvLabsList.Count
             Catch ex As Exception
                 MessageBox.Show("Error reading settings file", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                tLabList = labsDS.Tables("Labs")
+                dvLabsList = New DataView(tLabList, "", "LabName", DataViewRowState.CurrentRows)
             End Try
             Try
                 tGroup = labsDS.Tables("LabGroup")
@@ -99,6 +101,7 @@ Public Class LabsList
                 ' The method returns straight after the delete, so the loop never continues over
                 ' the changed row collection.
                 r.Delete()
+                If r.RowState = DataRowState.Deleted Then r.AcceptChanges()
                 Return SaveLabSettings()
             End If
         Next
@@ -279,6 +282,7 @@ Public Class LabsList
         For Each r As LabList.LabsRow In tLabList.Rows
             If r.LabID = LabId Then
                 r.Delete()
+                If r.RowState = DataRowState.Deleted Then r.AcceptChanges()
                 Return SaveLabSettings()
             End If
         Next
@@ -289,6 +293,7 @@ Public Class LabsList
         For Each r As LabList.LabsRow In tLabList.Rows
             If r.LabFile = labFileName Then
                 r.Delete()
+                If r.RowState = DataRowState.Deleted Then r.AcceptChanges()
                 Return SaveLabSettings()
             End If
         Next
