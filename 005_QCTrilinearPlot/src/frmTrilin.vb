@@ -90,10 +90,13 @@ Public Class frmTrilin
         End If
 
 
-        PrintDocument1.Print()
-        ' PrintPage draws printImage while Print runs, so it may only be disposed after Print
-        ' returns.
-        printImage.Dispose()
+        Try
+            PrintDocument1.Print()
+        Finally
+            ' PrintPage draws printImage while Print runs, so it may only be disposed after Print
+            ' returns.
+            printImage.Dispose()
+        End Try
 
     End Sub
     Dim printImage As Image
