@@ -91,6 +91,7 @@ Public Class frmTrilinear
                 Exit Sub
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MessageBox.Show("Error TR0083" & Environment.NewLine & "Error encountered while getting data", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
