@@ -122,13 +122,13 @@ Public Class CalcStep
 
     ''' <summary>
     ''' Single-operand form of parseCmdD. The difference is that a step beyond the input table gives
-    ''' 0 and a plain number goes through CInt.
+    ''' 0.
     ''' </summary>
-    Private Function parseCmd(ByVal sCmd As String) As Int32
+    Private Function parseCmd(ByVal sCmd As String) As Double
 
         Dim sColm As String = ""
         Dim bReturnZero As Boolean = False
-        Dim iResult As Int32
+        Dim iResult As Double
 
 
         bReturnZero = False
@@ -159,7 +159,7 @@ Public Class CalcStep
                 iResult = 0
             End If
         Else
-            iResult = CInt(sCmd)
+            iResult = CDbl(sCmd)
         End If
 
         Return iResult
