@@ -190,6 +190,8 @@ Public Class ChartLinear
 
         centreY = ht / 2
 
+        If Not fnt Is Nothing Then fnt.Dispose()
+
         If isPrint Then
             ' Labels are measured and drawn with this same font, so their rectangles fit the
             ' printed size.
@@ -217,6 +219,7 @@ Public Class ChartLinear
         pen.Color = Color.LightGray
         pen.DashStyle = Drawing.Drawing2D.DashStyle.Dash
         g.DrawLine(pen, 0, centreY, wid - paddingSpace, centreY)
+        pen.Dispose()
 
         'draw lines for points
         drawLinearPoints(g)
@@ -342,6 +345,11 @@ Public Class ChartLinear
 
             Next
 
+            myFont.Dispose()
+            fmt.Dispose()
+            fmtRight.Dispose()
+            br.Dispose()
+
         End If
 
     End Sub
@@ -354,12 +362,15 @@ Public Class ChartLinear
 
             For Each b As triBoundaries In boundaries
 
-                Dim y As Single = -scaleLinearValue(b.density, maxLinearValue, centreY, magnification) + yOffset + centreY
+                If Not b Is Nothing Then
+                    Dim y As Single = -scaleLinearValue(b.density, maxLinearValue, centreY, magnification) + yOffset + centreY
 
-                pen.Color = b.bColor
-                g.DrawLine(pen, 35, y, wid - paddingSpace, y)
+                    pen.Color = b.bColor
+                    g.DrawLine(pen, 35, y, wid - paddingSpace, y)
+                End If
 
             Next
+            pen.Dispose()
         End If
 
     End Sub
