@@ -83,7 +83,7 @@ Public Class ChartTrilinear
 #End Region
 #Region "legends"
     ''' <summary>
-    ''' _legendXoffset is Shared, so this value applies to every chart instance at once.
+    ''' _legendXoffset is per instance, so this value applies to this chart only.
     ''' </summary>
     Public Property legendXoffset() As Single
         Get
@@ -125,10 +125,9 @@ Public Class ChartTrilinear
             Return _yOffset * magnification
         End Get
         Set(ByVal val As Integer)
-            ' The event receives the value read back through the getter, so it is already
-            ' multiplied by magnification, unlike xOffsetChanged, which gets the raw stored value.
+            ' The event receives the raw stored value, like xOffsetChanged.
             _yOffset = val
-            RaiseEvent yOffsetChanged(yOffset)
+            RaiseEvent yOffsetChanged(val)
         End Set
     End Property
 #End Region 'yOffset
@@ -216,6 +215,9 @@ Public Class ChartTrilinear
         Dim x1, x2, x3 As Single
         Dim y1, y2, y3 As Single
 
+        If Not IsNothing(Me.fnt) Then
+            Me.fnt.Dispose()
+        End If
         If isPrint Then
             Me.fnt = New Font("Arial", 12, FontStyle.Regular)    ' Font to print with.
         Else
@@ -269,6 +271,7 @@ Public Class ChartTrilinear
             ' In print mode the title is drawn centred 5 px from the top, not taken from the label
             ' control.
             g.DrawString(titleLabel.Text, tempFont, Brushes.Black, CInt(wid / 2) - sz.Width / 2, 5)
+            tempFont.Dispose()
         Else
             ' now draw the title label at the bottom of the screen, on top of the picture box.
             titleLabel.Top = Me.Height - 12
@@ -302,6 +305,7 @@ Public Class ChartTrilinear
                 g.DrawEllipse(cbp, centreX + xOffset - xRad, centreY + yOffset - yRad, xRad * 2, yRad * 2)
 
             Next
+            cbp.Dispose()
         End If
 
     End Sub
@@ -479,6 +483,9 @@ Public Class ChartTrilinear
         Static legendCount As Integer
         Dim num As Integer
 
+        If reset OrElse legendCount >= 103 Then
+            legendCount = 0
+        End If
         legendCount = legendCount + 1
         Dim subs As Integer
         ' Counts 1 to 52 take one letter. From 53 on, two adjacent letters are taken from offset
@@ -503,7 +510,7 @@ Public Class ChartTrilinear
     Private _values As triValues()
     Private _boundaries As triBoundaries()
     Private _magnification As Single
-    Private Shared _legendXoffset As Single
+    Private _legendXoffset As Single
     Private _legendYoffset As Single
     Private _xOffset As Integer
     Private _yOffset As Integer
