@@ -114,6 +114,9 @@ Public Class xmlSetting
             SettingsExist = False
             tappSettings = New GlobalSettings.SettingsDataTable
             SaveSettings()
+            If Not My.Computer.FileSystem.FileExists(settingsFile) Then
+                Return False
+            End If
             Return ReadSettings()
         End If
         Return True
@@ -130,6 +133,7 @@ Public Class xmlSetting
             Catch ex As Exception
                 MessageBox.Show("Error reading settings file", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 statusOK = False
+                tappUpdates = New zalmeroData.dsLabTransfer.UpdatesDataTable
             End Try
             If tappUpdates.Rows.Count = 0 Then
             End If
