@@ -30,7 +30,7 @@ Public Class cParseData
     End Function
 
     Private Function RemoveDelimSpace(ByVal s As String) As String
-        ' Because startPos is Static, the scan start carries over between calls.
+        ' Because startPos is Static, the scan start carries over between recursive calls.
         Static startPos As Integer
         Dim afterText As Boolean
         Dim result As String = s
@@ -50,6 +50,7 @@ Public Class cParseData
                 afterText = False
             End If
         Next
+        startPos = 0
         Return result
     End Function
 
