@@ -469,7 +469,7 @@ Public Class frmComPort
         'If these threads are different, it returns true.
         If Me.txtTerminal.InvokeRequired Then
             Dim d As New SetTextCallback(AddressOf SetText)
-            Me.Invoke(d, New Object() {[text]})
+            Me.BeginInvoke(d, New Object() {[text]})
 
         Else
             Me.txtTerminal.Text &= [text]
