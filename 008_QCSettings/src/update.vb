@@ -95,7 +95,7 @@ Public Class update
             ''''''''''''''delete all uneccesary rows
             Dim tempDV As New DataView(UpdateEqDataset.Tables("EquipmentMaster"))
             With tempDV
-                .RowFilter = "Model='" & dr.Model & "' AND Process='" & dr.Process & "' AND NPR='" & dr.NPR & "'"
+                .RowFilter = "Model='" & dr.Model.Replace("'", "''") & "' AND Process='" & dr.Process.Replace("'", "''") & "' AND NPR='" & dr.NPR.Replace("'", "''") & "'"
             End With
             If tempDV.Count = 0 Then
                 dr.Delete()
@@ -106,7 +106,7 @@ Public Class update
             ''''''''''''''Add missing records
             Dim tempDV As New DataView(EqDataset)
             With tempDV
-                .RowFilter = "Model='" & dr.Model & "' AND Process='" & dr.Process & "' AND NPR='" & dr.NPR & "'"
+                .RowFilter = "Model='" & dr.Model.Replace("'", "''") & "' AND Process='" & dr.Process.Replace("'", "''") & "' AND NPR='" & dr.NPR.Replace("'", "''") & "'"
             End With
             If tempDV.Count = 0 Then
                 Dim drNew As dsEquipment.EquipmentMasterRow
@@ -562,7 +562,7 @@ Public Class update
                 'first clean up processes not used here
                 For Each dr As dsEquipment.ProcessRow In lDS.Rows
                     Dim tmpDv As New DataView(UpdateProcesTable)
-                    tmpDv.RowFilter = "ProcessName='" & dr.ProcessName & "' AND NPR='" & dr.NPR & "'"
+                    tmpDv.RowFilter = "ProcessName='" & dr.ProcessName.Replace("'", "''") & "' AND NPR='" & dr.NPR.Replace("'", "''") & "'"
                     If tmpDv.Count = 0 Then
                         dr.Delete()
                     End If
@@ -572,7 +572,7 @@ Public Class update
                 For Each dr As zalmeroData.dsProcess.ProcessRow In UpdateProcesTable.Rows
                     'Find record in local database
                     Dim tmpDv As New DataView(lDS)
-                    tmpDv.RowFilter = "ProcessName='" & dr.ProcessName & "' AND NPR='" & dr.NPR & "'"
+                    tmpDv.RowFilter = "ProcessName='" & dr.ProcessName.Replace("'", "''") & "' AND NPR='" & dr.NPR.Replace("'", "''") & "'"
                     'If missing, add it
                     If tmpDv.Count = 0 Then
                         Dim newRow As dsEquipment.ProcessRow = lDS.NewProcessRow
