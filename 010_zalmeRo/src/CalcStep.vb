@@ -16,7 +16,8 @@ Public Class CalcStep
 			For Each oCol In _OutputTable.Columns
 				If Not oCol.ColumnName = "Parameter" Then
 					If Not IsDBNull(_ResultTable.Rows(i).Item(oCol.ColumnName)) Then
-						_OutputTable.Rows(i).Item(oCol.ColumnName) = Calc(CStr(_ResultTable.Rows(i).Item(oCol.ColumnName)))
+						Dim dResult As Double = Calc(CStr(_ResultTable.Rows(i).Item(oCol.ColumnName)))
+						If Not Double.IsNaN(dResult) Then _OutputTable.Rows(i).Item(oCol.ColumnName) = dResult
 					End If
 				End If
 			Next
@@ -38,7 +39,7 @@ Public Class CalcStep
 			Next
 			Return calcResult(lstNum, lstOper, 0.0)
 		Else
-			Return parseCmd(cmd)
+			Return parseCmdD(New String() {cmd})(0)
 		End If
 	End Function
 	Private Function getActions(ByVal cmd As String) As List(Of String)
@@ -67,6 +68,10 @@ Public Class CalcStep
 		For i As Integer = 0 To sArray.GetUpperBound(0)
 			Dim iTemp As Integer
 			bFlag = False
+			If sArray(i).Length = 0 Then
+				ReturnArray(i) = If(i = 0, 0.0, Double.NaN)		'a leading sign counts from zero; an empty operand between two signs has no value
+				Continue For
+			End If
 			Select Case sArray(i).Substring(0, 1)					'get first character
 				Case "D"
 					ColName = "Density"
@@ -83,7 +88,12 @@ Public Class CalcStep
 			If Not bFlag Then
 				If IsNumeric(sArray(i).Substring(1)) Then			'D2 keeps the number 2 and reads the value from row 2 of the input table
 					iTemp = CInt(sArray(i).Substring(1)) - 1
-					ReturnArray(i) = CDbl(_InputTable.Rows(iTemp).Item(ColName))
+					If iTemp >= 0 AndAlso _InputTable.Rows.Count > iTemp Then		'make sure the row exists in the input table
+						ReturnArray(i) = CDbl(_InputTable.Rows(iTemp).Item(ColName))
+					Else
+						MessageBox.Show("Calculation error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+						ReturnArray(i) = Double.NaN
+					End If
 				Else
 					ReturnArray(i) = CDbl(0)
 				End If
@@ -126,7 +136,7 @@ Public Class CalcStep
 		End If
 	End Function
 	Private Function calcResult(ByVal sVals As List(Of Double), ByVal aActions As List(Of String), ByVal iStartVal As Double) As Double
-		Dim iPos As Integer = aActions.IndexOf("*")
+		Dim iPos As Integer = aActions.FindIndex(Function(a) a = "*" OrElse a = "/")
 		If iPos > -1 Then
 			iStartVal = CalcAndRemove(sVals, aActions, iPos)
 			Return calcResult(sVals, aActions, iStartVal)
