@@ -157,7 +157,12 @@ Public Class DataChart
 
         locRecordCount = tableChartData.Rows.Count
         If locRecordCount > 1 Then
-            myChartAims = New ChartAims(tableChartData.Rows(locRecordCount - 2)("AimsSourceID"), stripStep)
+            Try
+                myChartAims = New ChartAims(tableChartData.Rows(locRecordCount - 2)("AimsSourceID"), stripStep)
+            Catch ex As System.Exception
+                locRecordCount = 0
+                Return 0
+            End Try
         Else
             Return 0
         End If
@@ -204,7 +209,7 @@ Public Class ChartAims
                 cnMaster.Open()
             Catch ex As System.Exception
                 MessageBox.Show(ex.Message, "File error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Exit Sub
+                Throw
             End Try
             Dim iAim As Integer
             rs = cmdMaster.ExecuteReader()
