@@ -47,12 +47,11 @@ Public Class DataLabDetails
                 Using myReader As OleDbDataReader = dataCommand.ExecuteReader(CommandBehavior.CloseConnection)
                     ' An empty table prompts for a lab name and inserts it with LabID "labid".
                     ' After the reader closes, the method calls itself to read the new row back.
-                    ' If the insert fails, the table stays empty and the re-read prompts again.
+                    ' If the insert fails, no re-read is made and False is returned.
                     If Not myReader.HasRows Then
                         bErrorFlag = False
                         sLab = InputBox("A Lab name is required." & Environment.NewLine & "Input your lab name", "Lab name required")
-                        NewLab(sLab, "labid")
-                        bCreateFlag = True
+                        bCreateFlag = NewLab(sLab, "labid")
                     End If
                     nFieldCount = myReader.FieldCount
 
@@ -152,11 +151,10 @@ Public Class DataLabDetails
                         locLabName = Value
                     End If
                 End If
-            End If
-
-
-            If Update(False, "LabName", Value) Then
-                locLabName = Value
+            Else
+                If Update(False, "LabName", Value) Then
+                    locLabName = Value
+                End If
             End If
         End Set
     End Property
