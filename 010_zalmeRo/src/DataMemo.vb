@@ -42,6 +42,7 @@ Public Class DataMemo
 
     Private Sub OpenData()
         myConn.Open()
+        Try
         ' The connection is opened before and closed after this block, so the builder can read the
         ' table schema. Rows come back oldest first.
         myAdapter = New OleDbDataAdapter("select * from LabMemo ORDER by datetime", myConn)
@@ -49,7 +50,7 @@ Public Class DataMemo
         Try
             myAdapter.Fill(memoDataset)
         Catch ex As Exception
-            Debugger.Break()
+            Throw
         End Try
         Dim oleBuilder As New OleDbCommandBuilder(myAdapter)
         ' Brackets quote the column names in generated SQL, which is needed for the column named
@@ -60,8 +61,9 @@ Public Class DataMemo
         myAdapter.InsertCommand = oleBuilder.GetInsertCommand()
         myAdapter.DeleteCommand = oleBuilder.GetDeleteCommand
         memoTable = memoDataset.Tables(0)
-
-        myConn.Close()
+        Finally
+            myConn.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -95,8 +97,8 @@ Public Class DataMemo
     Public Sub MemoUpdate(ByVal smemo As String, ByVal index As Integer)
 
         For i As Integer = 0 To memoTable.Rows.Count - 1
-            If CInt(memoTable.Rows(i)("id")) = index Then
-                memoTable.Rows(i)("Memo") = smemo
+            If Not IsDBNull(memoTable.Rows(i)("id")) AndAlso CInt(memoTable.Rows(i)("id")) = index Then
+                memoTable.Rows(i)("Memo") = Left(smemo, 255)
             End If
         Next
 
@@ -107,7 +109,7 @@ Public Class DataMemo
     Public Sub MemoRemove(ByVal index As Integer)
 
         For i As Integer = 0 To memoTable.Rows.Count - 1
-            If CInt(memoTable.Rows(i)("id")) = index Then
+            If Not IsDBNull(memoTable.Rows(i)("id")) AndAlso CInt(memoTable.Rows(i)("id")) = index Then
                 ' Delete only marks the row, so the loop indices stay valid until Update removes
                 ' it.
                 memoTable.Rows(i).Delete()
