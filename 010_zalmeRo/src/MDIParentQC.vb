@@ -47,9 +47,9 @@ Public Class MDIParentQC
 
         Dim ChildForm As Form
 
-        ' Every MDI child is closed, frmMain included.
+        ' Every MDI child except frmMain is closed.
         For Each ChildForm In Me.MdiChildren
-            ChildForm.Close()
+            If ChildForm IsNot myfrmMain Then ChildForm.Close()
         Next ChildForm
 
     End Sub
@@ -865,7 +865,7 @@ Public Class MDIParentQC
         myfrmMain.MdiParent = Me
         'start the main form
         If SetupLab(pubSettings.FileName) Then
-            ToolStripMenuItemData.Enabled = True
+            ToolStripMenuItemData.Enabled = Not IsNothing(dtMain) AndAlso dtMain.Rows.Count > 0
             ' 30000 ms means the upload conditions are checked every 30 seconds.
             timWebUpdate.Interval = 30000
             ' Automatic upload starts only for LabType 1. The Options dialog later sets the timer
@@ -1070,10 +1070,13 @@ Public Class MDIParentQC
         'handle event
         AddHandler myfrmChart.SaveUpdate, AddressOf Me.locfrmChart_SaveUpdate
         AddHandler myfrmChart.CloseChart, AddressOf Me.locfrmChart_CloseChart
-        ' Errors from Show are ignored, and the chart stays in arrlistCharts.
+        ' If Show fails, the chart is removed from arrlistCharts and disposed.
         Try
             myfrmChart.Show()
         Catch ex As Exception
+            arrlistCharts.Remove(myfrmChart)
+            myfrmChart.Dispose()
+            MessageBox.Show("Error code: M1351", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Cursor = Cursors.Default
@@ -1176,6 +1179,8 @@ Public Class MDIParentQC
             End If
 
             Dim bUpdatefile As Boolean = False
+            Dim prevFile As String = pubSettings.FileName
+            Dim prevConnect As DataConnect = pubDataConnect
             ' Version -1 means the version table could not be read from this file.
             If myVersion.Version = -1 Then
                 MessageBox.Show("Cannot open the data file: " & FName & "It may be in located in another users folder or invalid", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -1251,6 +1256,9 @@ Public Class MDIParentQC
                     MessageBox.Show("Error code: M1461", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     myVersion = Nothing
                     Return False
+                Finally
+                    pubSettings.FileName = prevFile
+                    pubDataConnect = prevConnect
                 End Try
                 Dim msg As String
                 msg = "Error in data file: "
@@ -1441,6 +1449,7 @@ Public Class MDIParentQC
         labDetailsData = New DataLabDetails(pubDataConnect.oleConnection)
         If Not labDetailsData.OpenLabData() Then
             labDetailsData = Nothing
+            bSettingUp = False
             MessageBox.Show("Cannot open the data file: " & sFName, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'File is now invalid:
             Return False
@@ -1461,6 +1470,7 @@ Public Class MDIParentQC
         ' dtMain is replaced by the table that locDataMain builds. The cleared table is not kept.
         dtMain = locDataMain.MainDataTable()
         If IsNothing(dtMain) Then
+            bSettingUp = False
             MessageBox.Show("Cannot open the data file: " & sFName, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'File is now invalid:
             Return False
@@ -1606,7 +1616,7 @@ Public Class MDIParentQC
                     If myCforms.Count <= 3 Then
                         Dim tSpan As TimeSpan
                         tSpan = Now - dTimerStart
-                        If tSpan.Minutes > 10 Then
+                        If tSpan.TotalMinutes > 10 Then
                             ' The timer is stopped while SendData runs so no further tick starts a
                             ' second upload. It is rearmed afterwards whatever the transfer
                             ' returned.
@@ -1762,7 +1772,7 @@ Public Class MDIParentQC
                 If mydv.Register = mystring.Trim Then
                     'update local copy of the settings
                     pubSettings.updateFileReg(pubSettings.fileCode, mydv.Register, pubSettings.LabID)
-                    pubSettings.fileCode = mystring
+                    pubSettings.fileCode = mystring.Trim
                     MessageBox.Show("Ownership suceeded", "Ownership", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("Ownership failed", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
