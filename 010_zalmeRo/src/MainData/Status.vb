@@ -92,7 +92,7 @@ Public Class Status
 
         ' This always runs after the reads, so EquipmentIndex gets the values just loaded, or the
         ' no-result defaults.
-        EquipmentIndex(iEqID, icsid)
+        Return EquipmentIndex(iEqID, icsid)
     End Function
 
     ''' <summary>
@@ -154,7 +154,7 @@ Public Class Status
 
             oleConn.Open()
 
-            ' Failures only set the returned flag, and getStatus ignores that flag.
+            ' Failures only set the returned flag, and getStatus passes that flag back.
             Try
                 Dim iRecs As Integer = oleCommand.ExecuteNonQuery
             Catch ex As Exception
