@@ -80,6 +80,8 @@ Namespace My
             If pubSettings.statusOK = False Then
                 System.Windows.Forms.MessageBox.Show("AE0084: Application cannot continue", "Error", _
                 MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                e.Cancel = True
+                Exit Sub
             End If
             Try
                 CheckRegStartup()
@@ -137,14 +139,16 @@ Namespace My
             My.Application.Log.WriteException(e.Exception, TraceEventType.Critical, Environment.NewLine & "Application shut down at " & My.Computer.Clock.GmtTime.ToString)
             MessageBox.Show(e.Exception.Message, "Error", MessageBoxButtons.OK, _
             MessageBoxIcon.Stop)
-            ' The default button is Cancel, so pressing Enter quits. Retry leaves ExitApplication
-            ' unset and the program keeps running.
+            ' The default button is Cancel, so pressing Enter quits. Retry clears ExitApplication
+            ' and the program keeps running.
             If MessageBox.Show("An entry has been added to Windows event viewer logging this error." & vbCrLf & _
             "zalmeRo will now quit if you click Cancel" & vbCrLf & _
             "Click Retry to continue and you can try another option:" & vbCrLf & _
             "The application may be unstable and more errors will be encountered and the application will quit", _
             "Error", MessageBoxButtons.RetryCancel, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
                 e.ExitApplication = True
+            Else
+                e.ExitApplication = False
             End If
         End Sub
 
