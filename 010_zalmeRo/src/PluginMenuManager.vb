@@ -27,7 +27,11 @@ Public Class PluginMenuManager
 
         Dim asm As [Assembly]
         For Each dll As String In dlls
-            asm = [Assembly].LoadFile(dll)
+            Try
+                asm = [Assembly].LoadFile(dll)
+            Catch ex As Exception
+                Continue For
+            End Try
 
             Dim types() As Type = Nothing
 
@@ -47,7 +51,7 @@ Public Class PluginMenuManager
                         ' exception is swallowed and that type is skipped.
                         If AnInterface.Name = "QCPlugin" AndAlso AnInterface.Namespace = "PluginInterface" Then
                             Try
-                                Dim obj As Object = asm.CreateInstance(AType.Namespace & "." & AType.Name)
+                                Dim obj As Object = asm.CreateInstance(AType.FullName)
                                 Dim Plugin As QCPlugin = CType(obj, QCPlugin)
                                 ' Strictly greater: with LabType 2, a plugin of level 2 is not
                                 ' loaded.
@@ -81,7 +85,7 @@ Public Class PluginMenuManager
             If plugin.addMenuItem = menu.Name Then
                 menu.Items.Add(plugin.menuItem)
                 plugin.parentForm = fm
-                Exit For
+                Continue For
             End If
             For Each mnu As ToolStripMenuItem In menu.Items
                 ' Top-level menu names match ignoring case; second-level names must match exactly.
