@@ -43,7 +43,7 @@ Public Class cBackup
 				MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 				Return False
 			End Try
-			MessageBox.Show("Data was backed up to " & sFullNewFilename, "Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)
+			If Not bSilent Then MessageBox.Show("Data was backed up to " & sFullNewFilename, "Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)
 			Return True
 		End If
 	End Function
