@@ -123,8 +123,12 @@ Public Class comLabData
                             BackgroundWorkerLabData.ReportProgress(100, "Sent lab details: Success")
                     End Select
                 Catch S As SoapException
+                    success = enumSend.senderror
+                    errorMessage = S.Message
                     MessageBox.Show(S.Message, "Data send error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Catch ex As Exception
+                    success = enumSend.senderror
+                    errorMessage = ex.Message
                 End Try
         End Select
     End Sub
@@ -322,7 +326,7 @@ Public Class comLabData
     End Function
 
     Private Function SendToServiceLab(ByVal dsLabDetails As QCSettings.zalmeroData.dsLabTransfer) As enumSend
-        Dim myService As New QCSettings.zalmeroData.QCDataService
+        Using myService As New QCSettings.zalmeroData.QCDataService
 
         myService.Url = pubSettings.DataWebService
         myService.Timeout = 60000 '60 seconds'
@@ -421,6 +425,7 @@ Public Class comLabData
             End If
         End If
         Return enumSend.success
+        End Using
     End Function
 
     ''' <summary>
@@ -481,6 +486,7 @@ Public Class comLabData
                 bCheck = myService.Check
             Catch S As SoapException
                 'connect failure
+                bCheck = False
                 BackgroundWorkerCheck.ReportProgress(0, S.Message)
             Catch ex As Exception
                 bCheck = False
