@@ -424,10 +424,10 @@ Public Class dataInput1 : Inherits CSSpecs
         dtTarget = qa.getAimsStepsByID(iAimID)
 
         'set display values to null
-        For Each dr As DataRow In _resultsTable.Rows
+        For Each dr As DataRow In Me.Results.Rows
             ' Clearing first means a channel with no target, or no name for the step, shows an
-            ' empty deviation rather than one left from an earlier run. This needs the Results
-            ' table to exist already.
+            ' empty deviation rather than one left from an earlier run. Reading Results builds
+            ' the table if it does not exist yet.
             For Each dc As DataColumn In _resultsTable.Columns
                 If dc.ColumnName = "Density" OrElse dc.ColumnName = "Red" OrElse dc.ColumnName = "Green" OrElse dc.ColumnName = "Blue" Then
                     dr(dc) = DBNull.Value
