@@ -37,6 +37,7 @@ Public Class DataProcess
 
         Dim oleDBUpdateCmd As OleDb.OleDbCommand = oleAutoBuildCmd.GetUpdateCommand
         myDataAdapter.UpdateCommand = oleDBUpdateCmd
+        myConnection.Close()
 
     End Sub
 
