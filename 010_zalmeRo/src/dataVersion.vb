@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 
 Public Class dataVersion
     Private myConnString As String
-    Private sRegister As List(Of String)
+    Private sRegister As New List(Of String)
     Private sVersion As Single
 
     Private Sub GetVersion()
