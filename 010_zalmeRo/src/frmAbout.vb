@@ -252,6 +252,7 @@ Public Class frmAbout
 
         Dim myNewVersion As New frmNewVersion(sUrl, sComment)
         myNewVersion.ShowDialog()
+        myNewVersion.Dispose()
 
     End Sub
 
