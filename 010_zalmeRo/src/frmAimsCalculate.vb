@@ -12,12 +12,13 @@ Public Class frmAimsCalculate
         Dim res As Integer
         Dim msg As String = ""
         res = recalcAims(msg, Me.aimID)
-        ' recalcAims returns -1 when cancelled, -2 on any exception, otherwise the summed change
-        ' count. A cancelled run skips the 100% report and shows "No changes were made."
+        ' recalcAims returns -1 when cancelled before any change, -2 on any exception, otherwise the
+        ' summed change count. A cancelled run skips the 100% report.
         If res <> -1 Then
             If res = -2 Then 'was an error
+                MessageBox.Show(msg, "Aim recalculation", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
-            Else
+            ElseIf Not BackgroundWorkerAimsCalculate.CancellationPending Then
                 BackgroundWorkerAimsCalculate.ReportProgress(100, "Complete")
             End If
         End If
@@ -35,11 +36,11 @@ Public Class frmAimsCalculate
         Dim count As Integer = 0
         Dim total As Integer = 0
 
-        Dim calc As New calcAims(pubSettings.FileName)
-        Dim dt As DataTable = calc.openDescAims
-        total = dt.Rows.Count
-        count = 0
         Try
+            Dim calc As New calcAims(pubSettings.FileName)
+            Dim dt As DataTable = calc.openDescAims
+            total = dt.Rows.Count
+            count = 0
             For Each dr As DataRow In dt.Rows
                 count += 1
                 ' Dividing Integers with / gives a Double, which is rounded half to even on
@@ -60,11 +61,12 @@ Public Class frmAimsCalculate
 
                 ' Cancellation is checked only after the current aim has been recalculated.
                 If BackgroundWorkerAimsCalculate.CancellationPending Then
-                    Return -1
+                    Return If(res > 0, res, -1)
                 End If
             Next
 
         Catch ex As Exception
+            msg = ex.Message
             Return -2
         End Try
 
