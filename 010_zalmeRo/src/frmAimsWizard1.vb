@@ -433,7 +433,11 @@ Partial Public Class frmAimsWizard1
         Else
             aimData.variantID = arrlocDataAim.VariantID
         End If
-        aimData.expiryDate = arrlocDataAim.ExpiryDate
+        If arrlocDataAim.IsExpiryDateNull Then
+            aimData.expiryDate = Nothing
+        Else
+            aimData.expiryDate = arrlocDataAim.ExpiryDate
+        End If
         aimData.reference = arrlocDataAim.Reference
         If arrlocDataAim.IsReferenceOffsetIDNull Then
             aimData.ofsID = 0
@@ -590,10 +594,10 @@ Partial Public Class frmAimsWizard1
         End Set
     End Property
 
+    Private lastAimsSource As Integer
     Private Sub getAimData()
         ' Keeps the last loaded aim, so reselecting the same aim does not reread its tables. The
         ' early exits leave it unchanged, so hidden details load on the next call.
-        Static lastAimsSource As Integer
         If aimData.aimsSourceID = 0 Then
             Exit Sub
         End If
@@ -699,7 +703,9 @@ Partial Public Class frmAimsWizard1
                 If Me("") = True Then
                     ' Answering No puts the user back on the New Aim tab with the entry intact.
                     If MessageBox.Show("Changing view will cancel new aim entry. Are you sure?", "Cancel new aim", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+                        isLoading = True
                         TabControlViewAims.SelectedTab = TabPageNewAim
+                        isLoading = False
                         Exit Sub
                     End If
                     ShowDetails(False)
@@ -1048,6 +1054,7 @@ Partial Public Class frmAimsWizard1
 
 
         aimData.clear()
+        lastAimsSource = 0
         ' Averaging is off at the start of each new entry.
         CheckBoxAverage.Checked = False
         CheckBoxAverage.Enabled = True
@@ -1192,7 +1199,7 @@ Partial Public Class frmAimsWizard1
 
         'show aims
         If Not IsNothing(arrAims) Then
-            InputGridAim.Initialize(aimData.aimTable, myAims.outputs, Nothing, Nothing, "Parameter", False, GroupBoxAim.Height - 20)
+            InputGridAim.Initialize(aimData.aimTable, EnableResultTable, Nothing, Nothing, "Parameter", False, GroupBoxAim.Height - 20)
             InputGridAim.Visible = True
         Else
             InputGridAim.Visible = False
@@ -1430,7 +1437,13 @@ Partial Public Class frmAimsWizard1
         orNPR = aimData.npr
         ' aimsSourceID is 0 for a new aim, so updateAim inserts it. The returned source ID is then
         ' used for the steps.
+        If IsDate(txtExpiryDate.Text) Then aimData.expiryDate = CDate(txtExpiryDate.Text)
         aimResult = myAims.updateAim(aimData.aimTable, aimData.aimsSourceID, aimData.aim, aimData.code, aimData.csid, aimData.variantID, aimData.refID, aimData.adjustmentID, aimData.ofsID, aimData.expiryDate, "")
+        ' updateAim has already told the user why it failed.
+        If aimResult <= 0 Then
+            btnSaveAim.Enabled = True
+            Exit Sub
+        End If
         aimID = myAims.UpdateAimSteps(aimData.aimTable, aimResult)
 
         ' Leaving the New Aim tab goes through selectTab, which uses this ID to reselect the saved
@@ -1859,12 +1872,13 @@ Partial Public Class frmAimsWizard1
                 End If
             End If
         Next
-        If arrAvail.Rows.Count = 0 Then Exit Sub
+        If arrAvail.DefaultView.Count = 0 Then Exit Sub
         ComboBoxVariants.DisplayMember = "Name"
         ComboBoxVariants.ValueMember = "Index"
         ComboBoxVariants.DataSource = arrAvail
         ComboBoxVariants.Text = lblVariant.Text
         ComboBoxVariants.Visible = True
+        RemoveHandler ComboBoxVariants.SelectedIndexChanged, AddressOf ComboBoxVariants_SelectedIndexChanged
         AddHandler ComboBoxVariants.SelectedIndexChanged, AddressOf ComboBoxVariants_SelectedIndexChanged
     End Sub
 
