@@ -359,10 +359,10 @@ Public Class frmDensInput
         Set(ByVal lastDate As Date?)
             'if no last date then only first data
             _lastMonDate = lastDate
-            ' Only the minutes part of the time is tested. 14:00 and 00:00 both show as date only
-            ' ("d"), while 14:05 shows with the short time ("g").
+            ' Only a time of exactly 00:00 shows as date only ("d"), while any other time, such as
+            ' 14:00 or 14:05, shows with the short time ("g").
             If lastDate Is Nothing = False Then
-                If lastDate.Value.TimeOfDay.Minutes = 0 Then
+                If lastDate.Value.TimeOfDay = New System.TimeSpan(0) Then
                     Me.lblLastResult.Text = "Last result: " & lastDate.Value.ToString("d")
                 Else
                     Me.lblLastResult.Text = "Last result: " & lastDate.Value.ToString("g")
