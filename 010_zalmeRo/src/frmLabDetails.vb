@@ -193,6 +193,9 @@ Public Class frmLabDetails
                         If IsNumeric(c.Text) = True Then
                             myLabDetails.AgentID = c.Text
                             c.Text = myLabDetails.AgentID
+                        Else
+                            MessageBox.Show("Agent ID must be numeric and was not saved", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            Continue For
                         End If
                 End Select
                 c.ForeColor = Color.Black
