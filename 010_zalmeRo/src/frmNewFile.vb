@@ -71,21 +71,23 @@ Public Class frmNewFile
             ' FileOk runs before ShowDialog returns, so the template has already been copied when
             ' DataConnect opens the file.
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                pubSettings.FileName = SaveFileDialog1.FileName
-                sFName = SaveFileDialog1.FileName
-                pubDataConnect = Nothing
-                ' From here on the shared connection points at the new file.
-                pubDataConnect = New DataConnect(pubSettings.FileName)
+                Dim newConnect As New DataConnect(SaveFileDialog1.FileName)
 
-                Dim datlab As New DataLabDetails(pubDataConnect.oleConnection)
+                Dim datlab As New DataLabDetails(newConnect.oleConnection)
                 If Not datlab.NewLab(txtLabName.Text, txtLabID.Text) Then
                     MessageBox.Show("Error updating new file", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     bProceed = False
                 End If
                 datlab = Nothing
-                Dim datVer As New dataVersion(pubDataConnect.oleConnection)
+                Dim datVer As New dataVersion(newConnect.oleConnection)
                 datVer.Register = pubSettings.RegCode
                 datVer = Nothing
+
+                pubSettings.FileName = SaveFileDialog1.FileName
+                sFName = SaveFileDialog1.FileName
+                pubDataConnect = Nothing
+                ' From here on the shared connection points at the new file.
+                pubDataConnect = newConnect
 
                 Me.Hide()
                 Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -111,6 +113,7 @@ Public Class frmNewFile
             FileCopy(sTemplateFileName, SaveFileDialog1.FileName)
         Catch exp As Exception
             MessageBox.Show(exp.Message)
+            e.Cancel = True
             Exit Sub
         End Try
         bProceed = True
