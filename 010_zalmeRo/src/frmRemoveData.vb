@@ -145,6 +145,7 @@ Public Class frmRemoveData
                     Catch myException
                         Me.Cursor = Cursors.Default
                         MessageBox.Show("Error: RD0144", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return 0
                     End Try
                     If i = 0 Then
                         Me.Cursor = Cursors.Default
@@ -220,6 +221,7 @@ Public Class frmRemoveData
                     Catch myException As Exception
                         Me.Cursor = Cursors.Default
                         MessageBox.Show(myException.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        myConnection.Close()
                         Return False
                     End Try
                     result = True
@@ -366,6 +368,7 @@ Public Class frmRemoveData
                             cnt = cmd2.ExecuteNonQuery()
                         Catch myException
                             MessageBox.Show(myException.Message)
+                            myDeleted = False
                         End Try
                         If cnt = 0 Then
                             MessageBox.Show("No reference deleted.")
@@ -378,7 +381,7 @@ Public Class frmRemoveData
                     End If
                 End Try
                 Me.Cursor = Cursors.Default
-                MessageBox.Show("Reference deletion complete", "Reference deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If myDeleted Then MessageBox.Show("Reference deletion complete", "Reference deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case DialogResult.No
                 myDeleted = True
             Case DialogResult.Cancel
@@ -448,6 +451,7 @@ Public Class frmRemoveData
                             cnt = cmd2.ExecuteNonQuery()
                         Catch myException
                             MessageBox.Show(myException.Message)
+                            myDeleted = False
                         End Try
                         If cnt = 0 Then
                             Me.Cursor = Cursors.Default
@@ -461,7 +465,7 @@ Public Class frmRemoveData
                     End If
                 End Try
                 Me.Cursor = Cursors.Default
-                MessageBox.Show("correction factors deletion complete", "Correction factors deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If myDeleted Then MessageBox.Show("correction factors deletion complete", "Correction factors deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case DialogResult.No
                 myDeleted = True
             Case DialogResult.Cancel
