@@ -91,6 +91,7 @@ Public Class frmSendData
                         'Do nothing. Send all results
                     Case DialogResult.No
                         rbNewItems.Checked = True
+                        AllResultsButton = False
                     Case DialogResult.Cancel
                         txtStatus.Visible = True
                         Me.Enabled = True
