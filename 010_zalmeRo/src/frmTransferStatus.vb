@@ -159,6 +159,7 @@ Public Class frmTransferStatus
             Catch ex As Exception
                 msg = "Error encountered while uploading file!"
                 BackgroundWorkerUpload.ReportProgress(0, msg)
+                f.Close()
                 e.Result = False
                 Return
             End Try
@@ -228,7 +229,7 @@ Public Class frmTransferStatus
         ' InvalidOperationException.
         If e.Cancelled Then
             MessageBox.Show("Upload cancelled", "File upload", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        ElseIf Not CBool(e.Result) Then
+        ElseIf e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
             MessageBox.Show("Upload failed: Try again later or contact support", "File upload", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         btnClose.Text = "Close"
@@ -282,6 +283,7 @@ Public Class frmTransferStatus
             Catch ex As Exception
                 msg = "Error encountered while downloading file!"
                 BackgroundWorkerDownload.ReportProgress(0, msg)
+                f.Close()
                 e.Result = False
                 Return
             End Try
@@ -293,7 +295,7 @@ Public Class frmTransferStatus
             ' local file is deleted anyway.
             If BackgroundWorkerDownload.CancellationPending Then
                 msg = "Transfer cancelled"
-                BackgroundWorkerDownload.ReportProgress((CLng(startpos) * 100) / filesz, msg)
+                If filesz > 0 Then BackgroundWorkerDownload.ReportProgress((CLng(startpos) * 100) / filesz, msg)
                 f.Close()
                 'delete partially transferred file
                 Try
@@ -306,7 +308,7 @@ Public Class frmTransferStatus
                 BackgroundWorkerDownload.CancelAsync()
                 Return
             End If
-            BackgroundWorkerDownload.ReportProgress((CLng(startpos) * 100) / filesz, msg)
+            If filesz > 0 Then BackgroundWorkerDownload.ReportProgress((CLng(startpos) * 100) / filesz, msg)
             f.Write(buf, 0, partialsz)
         Loop While partialsz > 0
 
@@ -369,6 +371,7 @@ Public Class frmTransferStatus
         'Calculate the checksum of the file.
         f = New IO.FileStream(fname, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 4096)
         result = sha1.ComputeHash(f)
+        f.Close()
         ' This gives dash-separated hex pairs, 59 characters for the 20-byte SHA-1. The server
         ' hash must be in the same form to compare equal.
         Return BitConverter.ToString(result)
@@ -389,7 +392,7 @@ Public Class frmTransferStatus
         Handles BackgroundWorkerDownload.RunWorkerCompleted
         If e.Cancelled Then
             MessageBox.Show("Download cancelled", "File download", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        ElseIf Not CBool(e.Result) Then
+        ElseIf e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
             MessageBox.Show("Download failed: Try again later or contact support.", "File download", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         btnClose.Text = "Close"
