@@ -37,6 +37,7 @@ Public Class frmUpgrade
         sDestFile = System.IO.Path.GetTempFileName()
         If Not copyMaster(sDestFile) Then
             MessageBox.Show("Upgrade cannot start:" & vbCrLf & "Cannot copy master file to temporary file", "Upgrade error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            deleteTemp(sDestFile)
             btnClose.Visible = True
             Return False
         End If
@@ -58,6 +59,7 @@ Public Class frmUpgrade
         Next
         If Not bOK Then
             MessageBox.Show("Upgrade failed " & vbCrLf & msg.ToString, "Upgrade error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            deleteTemp(sDestFile)
             btnClose.Visible = True
             Return False
         End If
@@ -88,9 +90,11 @@ Public Class frmUpgrade
             ' Overwrite is allowed, though the rename has already freed this path.
             My.Computer.FileSystem.CopyFile(sDestFile, sSourceFile, True)
         Catch ex As Exception
-            MessageBox.Show("Copy upgraded file failed." & vbCrLf & ex.Message)
+            MessageBox.Show("Copy upgraded file failed." & vbCrLf & ex.Message & vbCrLf & " The upgraded file is: " & sDestFile)
+            btnClose.Visible = True
             Return False
         End Try
+        deleteTemp(sDestFile)
         ' add memo
         fout = New DataMemo(sSourceFile)
         fout.MemoAdd(scomment)
@@ -156,4 +160,11 @@ Public Class frmUpgrade
         End Try
         Return True
     End Function
+
+    Private Sub deleteTemp(ByVal sFName As String)
+        Try
+            System.IO.File.Delete(sFName)
+        Catch ex As Exception
+        End Try
+    End Sub
 End Class
