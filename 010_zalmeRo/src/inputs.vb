@@ -50,7 +50,7 @@ Public Class frmInputAv
         End If
         ' Re-averaging replaces the earlier average tab instead of adding a second one.
         If TabControlInput.TabPages.ContainsKey(tpName) Then
-            TabControlInput.TabPages.Remove(TabControlInput.TabPages(tpName))
+            removeTabPage(TabControlInput.TabPages(tpName))
         End If
         Dim ig As InputGrid.InputGrid
         Dim tp As New System.Windows.Forms.TabPage(tpName)
@@ -67,6 +67,15 @@ Public Class frmInputAv
         tp.Name = tpName
         TabControlInput.TabPages.Add(tp)
         TabControlInput.SelectedTab = tp
+    End Sub
+
+    Private Sub removeTabPage(ByVal tp As System.Windows.Forms.TabPage)
+        For Each ctl As Control In tp.Controls
+            Dim g As InputGrid.InputGrid = TryCast(ctl, InputGrid.InputGrid)
+            If g IsNot Nothing Then igList.Remove(g)
+        Next
+        TabControlInput.TabPages.Remove(tp)
+        tp.Dispose()
     End Sub
 
     Private Sub frmInputAv_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -172,7 +181,7 @@ Public Class frmInputAv
             'remove table from list
             listDT.Remove(rdt)
             'remove tab page
-            TabControlInput.TabPages.RemoveByKey(TabControlInput.SelectedTab.Name)
+            removeTabPage(TabControlInput.SelectedTab)
             'if it is the average tab use the null return to indicate average de-select
             If tabInd < 1 Then ' then average selected
                 'fire the average - which will go into column 5 +i of the reading table with positions entered
