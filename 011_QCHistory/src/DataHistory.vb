@@ -438,7 +438,7 @@ Public Class DataHistory
 #End Region
     ''' <summary>
     ''' Returns 1 once all three deletions have run. It returns 0 when the record is missing or when
-    ''' deleting Results or Calculations rows throws.
+    ''' deleting the ResultsSource, Results or Calculations rows throws.
     ''' </summary>
     Function DeleteRecord(ByVal id As Integer) As Integer
         Dim result As DataSet
@@ -458,11 +458,12 @@ Public Class DataHistory
                     result.Tables(0).Rows(0).Delete()
                     Try
 
-                        ' A failure here only shows the message, and the Results and Calculations
-                        ' rows are still deleted afterwards.
+                        ' A failure here shows the message and returns 0, and the Results and
+                        ' Calculations rows are left in place.
                         adp.Update(result)
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                        Return 0
                     End Try
 
 
