@@ -284,15 +284,16 @@ Public Class frmRemoveData
                 myData = New QCAims.QCAims.DataAims(pubSettings.FileName)
                 For i = 0 To sel.Count - 1
                     ' A failed DeleteAim is reported, the loop carries on with the remaining ids,
-                    ' and the function still returns True.
+                    ' and the function returns False.
                     If myData.DeleteAim(CInt(sel(i)), myError) < 1 Then
                         MessageBox.Show("Error deleting aims" & ControlChars.CrLf & myError, "Aim deletion", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        result = False
                     End If
                 Next i
                 myData = Nothing
 
                 Me.Cursor = Cursors.Default
-                MessageBox.Show("Aims deletion complete", "Aim deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If result Then MessageBox.Show("Aims deletion complete", "Aim deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case DialogResult.No
                 result = True
             Case DialogResult.Cancel
