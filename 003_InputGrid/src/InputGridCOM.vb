@@ -104,7 +104,7 @@ Public Class InputGridCOM
         ' thread.
         If dgvInput.InvokeRequired Then
             Dim d As New setSelectCallBack(AddressOf setSelect)
-            Me.Invoke(d, New Object() {col, row})
+            Me.BeginInvoke(d, New Object() {col, row})
 
         Else
 
