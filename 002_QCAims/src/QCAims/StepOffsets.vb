@@ -54,7 +54,14 @@ Public Class StepOffsets
         myConnection.Open()
         ' CloseConnection closes myConnection with the reader, so the adapter below reopens and
         ' closes it.
-        Using drCD As OleDbDataReader = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
+        Dim drCD As OleDbDataReader = Nothing
+        Try
+            drCD = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
+        Catch
+            myConnection.Close()
+            Throw
+        End Try
+        Using drCD
             Try
                 ' The last row read wins; csid stays 0 when the ID is not found.
                 While drCD.Read()
