@@ -482,7 +482,14 @@ Namespace QCAims
             myConnection.Open()
             ' CloseConnection closes the connection when the reader is disposed. The adapter below
             ' can then open it again by itself.
-            Using rStrip As OleDbDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+            Dim rStrip As OleDbDataReader = Nothing
+            Try
+                rStrip = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+            Catch
+                myConnection.Close()
+                Throw
+            End Try
+            Using rStrip
                 Try
                     ' If no row is found, ControlStripID and Aim keep their earlier values.
                     While rStrip.Read()
