@@ -63,4 +63,26 @@ Public Class AimsTests
         Assert.True(myEq.RemoveShareTable(1, 1, 5))
         Assert.False(myEq.isAimAssigned(1, 5))
     End Sub
+
+    <Fact>
+    Public Sub AdjustmentWithFewerStoredFactorsThanStepsStillLoads()
+        Dim myAdj As New AdjustmentSource(FreshTemplate())
+        Dim tAdj As DataTable = myAdj.newUpdateAdjustmentTable(3)
+        tAdj.Rows.RemoveAt(2)
+        Assert.True(myAdj.addAdjustment("Warm", "", 3, Steps(tAdj, 1, 2)))
+        Dim tLoaded As DataTable = myAdj.getAdjustmentTable(myAdj.getSourceID("Warm", 3).Value, 3)
+        Assert.Equal(2, CInt(tLoaded.Rows(1)("Red")))
+        Assert.True(IsDBNull(tLoaded.Rows(2)("Red")))
+    End Sub
+
+    <Fact>
+    Public Sub AimWithAnEmptyDensityCellIsSaved()
+        ' B&W film (strip 4): Base+Fog, Speed and Contrast in visual density; Contrast left empty.
+        Dim sFile As String = FreshTemplate()
+        Dim myAims As New StepAims(sFile)
+        Dim tAim As DataTable = myAims.newAimTable(4)
+        tAim.Rows(0)("Density") = 20 : tAim.Rows(1)("Density") = 100
+        Dim iAimID As Integer = myAims.updateAim(tAim, 0, "BW aim", "BW-1", 4, 0, 0, Nothing, 0, Now.AddYears(1), "")
+        Assert.Equal(3, New StepAims(sFile).getAimsStepsByID(iAimID).Rows.Count)
+    End Sub
 End Class
