@@ -61,10 +61,7 @@ Public Class ChartLinear
         End Set
     End Property
 
-    ''' <summary>
-    ''' Shared field, so this offset is common to every ChartLinear instance.
-    ''' </summary>
-    Private Shared _legendXoffset As Single = 0.0F
+    Private _legendXoffset As Single = 0.0F
     Public Property legendXoffset() As Single
         Get
             Return _legendXoffset
@@ -236,6 +233,7 @@ Public Class ChartLinear
             ' titleLabel is created in Load, so printing needs the control loaded first.
             Dim siz2 As SizeF = g.MeasureString(titleLabel.Text, f)
             g.DrawString(titleLabel.Text, f, Brushes.Black, CInt(wid / 2) - siz2.Width / 2, 5)
+            f.Dispose()
         Else
             titleLabel.Top = Height - 12
             titleLabel.Left = (wid / 2) - (titleLabel.Width / 2)
