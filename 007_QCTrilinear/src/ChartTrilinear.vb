@@ -294,6 +294,7 @@ Public Class ChartTrilinear
             cbp = New Pen(Color.Gray)
 
             For Each bnds As triBoundaries In boundaries
+                If bnds Is Nothing Then Continue For
 
                 ' The boundary is a circle with the scaled density as its radius. It is always
                 ' centred on the chart origin plus the pan offset.
