@@ -731,6 +731,9 @@ Public Class ChartY55
             ' zero as " 0".
             g.DrawString(Format(nextTick, "+##;-##; 0"), hGridFont, tickBrush, AxesLeft - 2, (iIndex * locScaleY) - 5, tickFormat)
         Next
+        hGridFont.Dispose()
+        tickBrush.Dispose()
+        tickFormat.Dispose()
     End Sub
 
     Private Sub DrawLimits()
