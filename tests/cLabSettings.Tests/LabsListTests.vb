@@ -20,4 +20,12 @@ Public Class LabsListTests
         Assert.True(myRead.RemoveLab("L1"))
         Assert.Equal(0, New cLabSettings.QCLabGroups.LabsList().LabCount)
     End Sub
+
+    <Fact>
+    Public Sub UnreadableLabListGivesAnEmptyList()
+        File.WriteAllText(Path.Combine(CleanSettingsFolder(), "lablist.xml"), "not a lab list")
+        Dim myLabs As cLabSettings.QCLabGroups.LabsList = Nothing
+        Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() myLabs = New cLabSettings.QCLabGroups.LabsList)
+        Assert.Equal(0, myLabs.LabCount)
+    End Sub
 End Class
