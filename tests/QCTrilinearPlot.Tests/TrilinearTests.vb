@@ -37,4 +37,12 @@ Public Class TrilinearTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub LegendLettersStartAgainAfterTheLastPair()
+        Using myChart As New Global.QCTrilinear.ChartTrilinear
+            myChart.values = Enumerable.Range(1, 104).Select(Function(i) New Global.QCTrilinear.triValues With {.Red = CShort(i)}).ToArray()
+            Assert.Equal({"YZ", "a"}, {myChart.values(102).legend, myChart.values(103).legend})
+        End Using
+    End Sub
 End Class
