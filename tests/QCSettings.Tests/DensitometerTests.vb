@@ -59,6 +59,14 @@ Public Class DensitometerTests
     End Sub
 
     <Fact>
+    Public Sub SpacedTagsJoinAlsoInLaterReadings()
+        Dim myPort As frmComPort = NewPort("N", 3, "Density", "Red", "Green", "Blue")
+        Feed(myPort, "R120 G 130 ")
+        Feed(myPort, "B 140 ")
+        Assert.Equal({"2,0=120", "3,0=130", "4,0=140"}, lCells)
+    End Sub
+
+    <Fact>
     Public Sub TagCaseMustSuitTheStripTypeWhenDensitometerIdentifiesColours()
         Dim myPort As frmComPort = NewPort("P", 2, "Red", "Green", "Blue")
         myPort.autoID = True
