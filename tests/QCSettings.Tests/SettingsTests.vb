@@ -34,6 +34,17 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub UnreadableUpdatesFileLeavesAnEmptyLog()
+        Dim sDir As String = CleanSettingsFolder()
+        Call New xmlSetting(True).SaveSettings()
+        File.WriteAllText(Path.Combine(sDir, "zalmeRoupdates.xml"), "not xml")
+        Dim mySettings As xmlSetting = Nothing
+        Dim asked As List(Of String) = Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() mySettings = New xmlSetting(True))
+        Assert.Equal({"Error"}, asked)
+        Assert.Equal(0, mySettings.updatesTable().Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub SavedMessagesAccumulateInMessagesFile()
         Dim sDir As String = CleanSettingsFolder()
         Dim myMessages As New webMessages(New xmlSetting(True).settingsFolder)
