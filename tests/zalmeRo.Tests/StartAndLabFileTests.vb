@@ -140,4 +140,13 @@ Public Class StartAndLabFileTests
         End Using
         Assert.Equal(0, New DataMemo(pubSettings.FileName).Memos().Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub RetryAfterAnUnhandledErrorKeepsTheProgramRunning()
+        Dim e As New Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs(True, New InvalidOperationException("Test error"))
+        Dim myHandler As Reflection.MethodInfo = GetType(Global.zalmeRo.My.MyApplication).GetMethod("MyApplication_UnhandledException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Answering(New Dictionary(Of String, DialogResult) From {{"Error", DialogResult.Retry}}, Sub() myHandler.Invoke(Global.zalmeRo.My.MyProject.Application, {Nothing, e}), asked)
+        Assert.Equal({"Error", "Error"}, asked)
+        Assert.False(e.ExitApplication)
+    End Sub
 End Class
