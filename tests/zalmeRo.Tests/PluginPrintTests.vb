@@ -51,6 +51,29 @@ Public Class PluginPrintTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ANativeDllInThePluginsFolderLeavesThePluginLoaded()
+        FreshMachine()
+        Dim sPlugins As String = Path.Combine(Application.StartupPath, "plugins")
+        Directory.CreateDirectory(sPlugins)
+        Dim sDll As String = Path.Combine(sPlugins, "ExamplePlugin.dll")
+        Dim sNative As String = Path.Combine(sPlugins, "native.dll")
+        File.Copy(Path.Combine(RepoRoot(), "010_zalmeRo", "src", "bin", "Debug", "plugins", "ExamplePlugin.dll"), sDll, True)
+        File.Copy(Path.Combine(RepoRoot(), "010_zalmeRo", "src", "bin", "Debug", "libkernel32.so"), sNative, True)
+        Try
+            pubSettings.LabType = 0
+            Using frm As Form = MainWindow()
+                Dim manager As New PluginMenuManager
+                manager.getPlugins()
+                manager.addPluginMenu(frm)
+                Assert.Equal("Example plug-in...", CType(frm.MainMenuStrip.Items(0), ToolStripMenuItem).DropDownItems(0).Text)
+            End Using
+        Finally
+            File.Delete(sDll)
+            File.Delete(sNative)
+        End Try
+    End Sub
+
     ''' <summary>Clicks the form's Print item, accepts the print dialog (default printer) and returns the PDF the
     ''' PDF queue (stubs/printer) leaves in its folder.</summary>
     Private Function PrintedPdf(ByVal frm As Form, ByVal mnuPrint As ToolStripMenuItem) As String
