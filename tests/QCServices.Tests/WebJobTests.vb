@@ -46,6 +46,25 @@ Public Class WebJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RestoreOfAFileMissingOnTheServerReportsTheFailure()
+        Dim asked As New List(Of String)
+        Using frm As New frmTransferStatus
+            frm.mode = frmTransferStatus.eMode.restore
+            frm.filename = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".mdb")
+            frm.serverFileName = "missing.mdb"
+            frm.folder = "QCTEST01"
+            Dim dEnd As Date = Now.AddSeconds(60)
+            Answering(New Dictionary(Of String, Windows.Forms.DialogResult), Sub()
+                                                                                  frm.Show()
+                                                                                  Do
+                                                                                      Windows.Forms.Application.DoEvents()
+                                                                                  Loop Until asked.Count > 0 OrElse Now > dEnd
+                                                                              End Sub, asked)
+            Assert.Equal({"File download"}, asked)
+        End Using
+    End Sub
+
     ''' <summary>What frmWebBackup's Backup and Restore open: the transfer dialog, until its transfer ends.</summary>
     Private Function Transfer(ByVal mode As frmTransferStatus.eMode, ByVal sFile As String) As String
         Using frm As New frmTransferStatus
