@@ -104,4 +104,28 @@ Public Class EquipmentAimsTests
         Assert.Equal(0, myInfo.countAims("E6", 3, 3))
         Assert.Equal(1, myInfo.countAims("E6", 3, 4))
     End Sub
+
+    <Fact>
+    Public Sub AnAimWithoutExpiryDateOpensAndSavesTheTypedDate()
+        Dim sFile As String = FreshLab()
+        Dim myAims As New QCAims.QCAims.StepAims(sFile)
+        Dim tAim As DataTable = myAims.newAimTable(1)
+        For Each row As DataRow In tAim.Rows
+            row("Red") = 20 : row("Green") = 20 : row("Blue") = 20
+        Next
+        Dim iAimID As Integer = myAims.updateAim(tAim, 0, "C41 aim", "C41-1", 1, 1, 0, Nothing, 0, Now.AddYears(1), "")
+        myAims.UpdateAimSteps(tAim, iAimID)
+        ' An aim brought over from an older lab file may have no expiry date.
+        Sqlite(sFile, "UPDATE AimsSource SET ExpiryDate=NULL")
+        Using frm As New frmAimsWizard1(False, iAimID, 0)
+            frm.Show()
+            Assert.Equal("C41 aim", frm.ListViewAims.SelectedItems(0).Text)
+            frm.chkShowDetails.Checked = True
+            frm.ToolStripButtonLock.PerformClick()
+            frm.txtExpiryDate.Text = New Date(2031, 5, 6).ToShortDateString
+            frm.btnSaveAim.PerformClick()
+            frm.btnClose.PerformClick()
+        End Using
+        Assert.Equal("2031-05-06", Sqlite(sFile, "SELECT date(ExpiryDate) FROM AimsSource"))
+    End Sub
 End Class
