@@ -42,6 +42,7 @@ Public Class InputGridCOM
     Private Sub PortClose()
         If IsNothing(myComSetup) Then Exit Sub
         myComSetup.PortClose()
+        myComSetup.Dispose()
         myComSetup = Nothing
     End Sub
     Public Sub COMShow()
@@ -103,7 +104,7 @@ Public Class InputGridCOM
         ' thread.
         If dgvInput.InvokeRequired Then
             Dim d As New setSelectCallBack(AddressOf setSelect)
-            Me.Invoke(d, New Object() {col, row})
+            Me.BeginInvoke(d, New Object() {col, row})
 
         Else
 

@@ -61,10 +61,7 @@ Public Class ChartLinear
         End Set
     End Property
 
-    ''' <summary>
-    ''' Shared field, so this offset is common to every ChartLinear instance.
-    ''' </summary>
-    Private Shared _legendXoffset As Single = 0.0F
+    Private _legendXoffset As Single = 0.0F
     Public Property legendXoffset() As Single
         Get
             Return _legendXoffset
@@ -190,6 +187,8 @@ Public Class ChartLinear
 
         centreY = ht / 2
 
+        If Not fnt Is Nothing Then fnt.Dispose()
+
         If isPrint Then
             ' Labels are measured and drawn with this same font, so their rectangles fit the
             ' printed size.
@@ -217,6 +216,7 @@ Public Class ChartLinear
         pen.Color = Color.LightGray
         pen.DashStyle = Drawing.Drawing2D.DashStyle.Dash
         g.DrawLine(pen, 0, centreY, wid - paddingSpace, centreY)
+        pen.Dispose()
 
         'draw lines for points
         drawLinearPoints(g)
@@ -233,6 +233,7 @@ Public Class ChartLinear
             ' titleLabel is created in Load, so printing needs the control loaded first.
             Dim siz2 As SizeF = g.MeasureString(titleLabel.Text, f)
             g.DrawString(titleLabel.Text, f, Brushes.Black, CInt(wid / 2) - siz2.Width / 2, 5)
+            f.Dispose()
         Else
             titleLabel.Top = Height - 12
             titleLabel.Left = (wid / 2) - (titleLabel.Width / 2)
@@ -342,6 +343,11 @@ Public Class ChartLinear
 
             Next
 
+            myFont.Dispose()
+            fmt.Dispose()
+            fmtRight.Dispose()
+            br.Dispose()
+
         End If
 
     End Sub
@@ -354,12 +360,15 @@ Public Class ChartLinear
 
             For Each b As triBoundaries In boundaries
 
-                Dim y As Single = -scaleLinearValue(b.density, maxLinearValue, centreY, magnification) + yOffset + centreY
+                If Not b Is Nothing Then
+                    Dim y As Single = -scaleLinearValue(b.density, maxLinearValue, centreY, magnification) + yOffset + centreY
 
-                pen.Color = b.bColor
-                g.DrawLine(pen, 35, y, wid - paddingSpace, y)
+                    pen.Color = b.bColor
+                    g.DrawLine(pen, 35, y, wid - paddingSpace, y)
+                End If
 
             Next
+            pen.Dispose()
         End If
 
     End Sub

@@ -145,6 +145,7 @@ Public Class frmRemoveData
                     Catch myException
                         Me.Cursor = Cursors.Default
                         MessageBox.Show("Error: RD0144", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return 0
                     End Try
                     If i = 0 Then
                         Me.Cursor = Cursors.Default
@@ -220,6 +221,7 @@ Public Class frmRemoveData
                     Catch myException As Exception
                         Me.Cursor = Cursors.Default
                         MessageBox.Show(myException.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        myConnection.Close()
                         Return False
                     End Try
                     result = True
@@ -282,15 +284,16 @@ Public Class frmRemoveData
                 myData = New QCAims.QCAims.DataAims(pubSettings.FileName)
                 For i = 0 To sel.Count - 1
                     ' A failed DeleteAim is reported, the loop carries on with the remaining ids,
-                    ' and the function still returns True.
+                    ' and the function returns False.
                     If myData.DeleteAim(CInt(sel(i)), myError) < 1 Then
                         MessageBox.Show("Error deleting aims" & ControlChars.CrLf & myError, "Aim deletion", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        result = False
                     End If
                 Next i
                 myData = Nothing
 
                 Me.Cursor = Cursors.Default
-                MessageBox.Show("Aims deletion complete", "Aim deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If result Then MessageBox.Show("Aims deletion complete", "Aim deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case DialogResult.No
                 result = True
             Case DialogResult.Cancel
@@ -366,6 +369,7 @@ Public Class frmRemoveData
                             cnt = cmd2.ExecuteNonQuery()
                         Catch myException
                             MessageBox.Show(myException.Message)
+                            myDeleted = False
                         End Try
                         If cnt = 0 Then
                             MessageBox.Show("No reference deleted.")
@@ -378,7 +382,7 @@ Public Class frmRemoveData
                     End If
                 End Try
                 Me.Cursor = Cursors.Default
-                MessageBox.Show("Reference deletion complete", "Reference deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If myDeleted Then MessageBox.Show("Reference deletion complete", "Reference deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case DialogResult.No
                 myDeleted = True
             Case DialogResult.Cancel
@@ -448,6 +452,7 @@ Public Class frmRemoveData
                             cnt = cmd2.ExecuteNonQuery()
                         Catch myException
                             MessageBox.Show(myException.Message)
+                            myDeleted = False
                         End Try
                         If cnt = 0 Then
                             Me.Cursor = Cursors.Default
@@ -461,7 +466,7 @@ Public Class frmRemoveData
                     End If
                 End Try
                 Me.Cursor = Cursors.Default
-                MessageBox.Show("correction factors deletion complete", "Correction factors deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If myDeleted Then MessageBox.Show("correction factors deletion complete", "Correction factors deletion", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case DialogResult.No
                 myDeleted = True
             Case DialogResult.Cancel
