@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports zalmeRo
 
-''' <summary>The start (issue 8) and the lab-file jobs of the File and View menus (issue 11): new, open, upgrade,
+''' <summary>The start and the lab-file jobs of the File and View menus: new, open, upgrade,
 ''' data folder, ownership, lab details, memo.</summary>
 Public Class StartAndLabFileTests
     Private asked As New List(Of String)

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports zalmeRo
 
-''' <summary>About's "Check for updated software" (issue 21) against the QCServices stand-in, run here with a data
+''' <summary>About's "Check for updated software" against the QCServices stand-in, run here with a data
 ''' folder of its own, reached through a proxy as the program reaches its hosts.</summary>
 Public Class UpdateCheckTests
     <Fact>
