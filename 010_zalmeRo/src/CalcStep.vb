@@ -95,7 +95,7 @@ Public Class CalcStep
 						ReturnArray(i) = Double.NaN
 					End If
 				Else
-					ReturnArray(i) = CDbl(0)
+					ReturnArray(i) = 0
 				End If
 			Else
 				ReturnArray(i) = CDbl(sArray(i))
@@ -129,7 +129,7 @@ Public Class CalcStep
 				End If
 
 			Else
-				Return CInt(0)
+				Return 0
 			End If
 		Else
 			Return CInt(sCmd)

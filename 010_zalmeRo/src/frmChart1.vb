@@ -120,15 +120,15 @@ Public Class frmChart1
         Dim count As Integer, count2 As Integer
         ' A click toggles between showing only the clicked chart and showing all of them again.
         If ChartDisplay = -1 Then  'Currently ALL charts are being shown
-            ChartDisplay = CType(CType(sender, Control).Tag, Integer)
+            ChartDisplay = CType(sender.Tag, Integer)
             For count = 0 To mycharts.Count - 1
-                CType(mycharts(count), Control).Visible = False
+                mycharts(count).Visible = False
             Next
-            CType(sender, Control).Visible = True
+            sender.Visible = True
         Else  'A single chart is displayed
             ChartDisplay = -1
             For count2 = 0 To mycharts.Count - 1
-                CType(mycharts(count2), Control).Visible = True
+                mycharts(count2).Visible = True
             Next
             lblComment.Visible = False
         End If
@@ -282,7 +282,7 @@ Public Class frmChart1
             mycharts.Insert(count, New ChartPlotY55.ChartY55)
             ' The Tag holds the chart's index; Chart_ChartClick uses it to choose which chart to
             ' show on its own.
-            CType(mycharts(count), Control).Tag = count
+            mycharts(count).Tag = count
             AddHandler mycharts(count).ChartClick, AddressOf Chart_ChartClick
             AddHandler mycharts(count).ItemClick, AddressOf Chart_ItemClick
             AddHandler mycharts(count).ItemRightClick, AddressOf Chart_ItemRightClick

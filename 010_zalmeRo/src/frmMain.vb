@@ -28,7 +28,7 @@ Public Class frmMain
                 If .Count = 0 Then Return Nothing
                 ' MultiSelect is False, so there is at most one selected row. The bound DataRow is
                 ' returned as a MainRow.
-                Return CType(CType(.Item(0), DataGridViewRow).DataBoundItem, DataRowView).Row
+                Return CType(.Item(0).DataBoundItem, DataRowView).Row
             End With
         End Get
     End Property
@@ -443,7 +443,7 @@ Public Class frmMain
     Private Sub dgvMain_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMain.SelectionChanged
         If isLoading Then Exit Sub ' ignore selection changes during loading of the GridView.
         If dgvMain.SelectedRows.Count = 0 Then Exit Sub
-        Dim rw As dsMain.MainRow = CType(CType(dgvMain.SelectedRows.Item(0), DataGridViewRow).DataBoundItem, DataRowView).Row
+        Dim rw As dsMain.MainRow = CType(dgvMain.SelectedRows.Item(0).DataBoundItem, DataRowView).Row
         RaiseEvent statusUpdate(rw)
     End Sub
 
