@@ -51,9 +51,9 @@ Namespace DataSetChartDataTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
         Public Overridable Function GetData(ByVal EquipmentID As Integer, ByVal ControlStripID As Integer, ByVal [Step] As Short) As DataSetChartData.DataTableChartDataDataTable
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(EquipmentID,Integer)
-            Me.Adapter.SelectCommand.Parameters(1).Value = CType(ControlStripID,Integer)
-            Me.Adapter.SelectCommand.Parameters(2).Value = CType([Step],Short)
+            Me.Adapter.SelectCommand.Parameters(0).Value = EquipmentID
+            Me.Adapter.SelectCommand.Parameters(1).Value = ControlStripID
+            Me.Adapter.SelectCommand.Parameters(2).Value = [Step]
             Dim dataTable As DataSetChartData.DataTableChartDataDataTable = New DataSetChartData.DataTableChartDataDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable

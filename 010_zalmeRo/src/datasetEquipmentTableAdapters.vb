@@ -126,14 +126,14 @@ Namespace datasetEquipmentTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
         Public Overridable Function GetDataByID(ByVal ID As Integer) As datasetEquipment.EquipmentDataTable
-            Me.CommandCollection(1).Parameters(0).Value = CType(ID,Integer)
+            Me.CommandCollection(1).Parameters(0).Value = ID
             Return Me.FillBy(Me.CommandCollection(1))
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
         Public Overridable Function GetDataByEnabled(ByVal Enabled As Boolean) As datasetEquipment.EquipmentDataTable
-            Me.CommandCollection(2).Parameters(0).Value = CType(Enabled,Boolean)
+            Me.CommandCollection(2).Parameters(0).Value = Enabled
             Return Me.FillBy(Me.CommandCollection(2))
         End Function
         
@@ -163,7 +163,7 @@ Namespace datasetEquipmentTableAdapters
             If (Name Is Nothing) Then
                 command.Parameters(0).Value = Global.System.DBNull.Value
             Else
-                command.Parameters(0).Value = CType(Name,String)
+                command.Parameters(0).Value = Name
             End If
             Return AdapterExecuteScalar(command)
         End Function
@@ -172,14 +172,14 @@ Namespace datasetEquipmentTableAdapters
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, false)>  _
         Public Overridable Function DeleteQueryID(ByVal ID As Integer) As Integer
             Dim command As Global.System.Data.OleDb.OleDbCommand = Me.CommandCollection(5)
-            command.Parameters(0).Value = CType(ID,Integer)
+            command.Parameters(0).Value = ID
             Return AdapterExecuteNonQuery(command)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overridable Function ScalarQueryEnabled(ByVal Enabled As Boolean) As Global.System.Nullable(Of Integer)
             Dim command As Global.System.Data.OleDb.OleDbCommand = Me.CommandCollection(6)
-            command.Parameters(0).Value = CType(Enabled,Boolean)
+            command.Parameters(0).Value = Enabled
             Return AdapterExecuteScalar(command)
         End Function
     End Class
@@ -259,7 +259,7 @@ Namespace datasetEquipmentTableAdapters
             If (NPR Is Nothing) Then
                 Me.Adapter.SelectCommand.Parameters(0).Value = Global.System.DBNull.Value
             Else
-                Me.Adapter.SelectCommand.Parameters(0).Value = CType(NPR,String)
+                Me.Adapter.SelectCommand.Parameters(0).Value = NPR
             End If
             Dim dataTable As datasetEquipment.EquipmentMasterDataTable = New datasetEquipment.EquipmentMasterDataTable
             Me.Adapter.Fill(dataTable)

@@ -56,7 +56,7 @@ Namespace datasetResultsTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
         Public Overridable Function GetData(ByVal id As Integer) As datasetResults.ResultsSourceCommentsDataTable
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(id,Integer)
+            Me.Adapter.SelectCommand.Parameters(0).Value = id
             Dim dataTable As datasetResults.ResultsSourceCommentsDataTable = New datasetResults.ResultsSourceCommentsDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable
@@ -131,7 +131,7 @@ Namespace datasetResultsTableAdapters
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
         Public Overridable Function GetDataByID(ByVal id As Integer) As datasetResults.ResultsSourceDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(id,Integer)
+            Me.Adapter.SelectCommand.Parameters(0).Value = id
             Dim dataTable As datasetResults.ResultsSourceDataTable = New datasetResults.ResultsSourceDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable
@@ -140,7 +140,7 @@ Namespace datasetResultsTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overridable Function ScalarQueryCountByEqID(ByVal EquipmentID As Integer) As Global.System.Nullable(Of Integer)
             Dim command As Global.System.Data.OleDb.OleDbCommand = Me.CommandCollection(1)
-            command.Parameters(0).Value = CType(EquipmentID,Integer)
+            command.Parameters(0).Value = EquipmentID
             Return AdapterExecuteScalar(command)
         End Function
     End Class

@@ -49,7 +49,7 @@ Namespace dsMainTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
         Public Overridable Function GetData(ByVal Enabled As Boolean) As dsMain.MainDataTable
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(Enabled,Boolean)
+            Me.Adapter.SelectCommand.Parameters(0).Value = Enabled
             Dim dataTable As dsMain.MainDataTable = New dsMain.MainDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable
@@ -190,7 +190,7 @@ Namespace dsMainTableAdapters
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, false)>  _
         Public Overridable Function DeleteQueryEqID(ByVal EquipmentID As Integer) As Integer
             Dim command As Global.System.Data.OleDb.OleDbCommand = Me.CommandCollection(1)
-            command.Parameters(0).Value = CType(EquipmentID,Integer)
+            command.Parameters(0).Value = EquipmentID
             Return AdapterExecuteNonQuery(command)
         End Function
     End Class
@@ -260,8 +260,8 @@ Namespace dsMainTableAdapters
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
         Public Overridable Function GetDataTop1(ByVal ControlStripID As Integer, ByVal EquipmentID As Integer) As dsMain.ResultsSourceStatusDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(ControlStripID,Integer)
-            Me.Adapter.SelectCommand.Parameters(1).Value = CType(EquipmentID,Integer)
+            Me.Adapter.SelectCommand.Parameters(0).Value = ControlStripID
+            Me.Adapter.SelectCommand.Parameters(1).Value = EquipmentID
             Dim dataTable As dsMain.ResultsSourceStatusDataTable = New dsMain.ResultsSourceStatusDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable
@@ -270,8 +270,8 @@ Namespace dsMainTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overridable Function ScalarQueryCount(ByVal ControlStripID As Integer, ByVal EquipmentID As Integer) As Global.System.Nullable(Of Integer)
             Dim command As Global.System.Data.OleDb.OleDbCommand = Me.CommandCollection(1)
-            command.Parameters(0).Value = CType(ControlStripID,Integer)
-            command.Parameters(1).Value = CType(EquipmentID,Integer)
+            command.Parameters(0).Value = ControlStripID
+            command.Parameters(1).Value = EquipmentID
             Return AdapterExecuteScalar(command)
         End Function
     End Class
