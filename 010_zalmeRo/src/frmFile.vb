@@ -90,7 +90,7 @@ Public Class frmFile
             ' An empty name never counts as a match.
             If sFN <> "" Then
                 ' Compares against the File column, using an exact, case-sensitive path match.
-                If sFN = lvFiles.Items(i).SubItems(2).Text Then
+                If sFN = lvFiles.Items(i).SubItems(cFILENAME).Text Then
                     Return True
                 End If
             End If
@@ -160,7 +160,7 @@ Public Class frmFile
             Next
             If labFile <> "" Then
                 For i = 0 To tLabList.Table.Rows.Count - 1
-                    If lvFiles.Items.Item(i).SubItems(2).Text = labFile Then
+                    If lvFiles.Items.Item(i).SubItems(cFILENAME).Text = labFile Then
                         lvFiles.Items.Item(i).Selected = True
                         lvFiles.Select()
                         Exit For
@@ -234,7 +234,7 @@ Public Class frmFile
         For Each sItem In ss
             ' Labs are removed by the LabID column, not by file path. The selected items are read
             ' here, before LoadList clears the list.
-            myLabList.RemoveLab(sItem.SubItems(1).Text)
+            myLabList.RemoveLab(sItem.SubItems(cID).Text)
         Next
         LoadList("")
         LabsChanged = True
@@ -254,7 +254,7 @@ Public Class frmFile
         If lvFiles.SelectedItems.Count = 0 Then Exit Sub
         ' Only the first selected lab is opened, even when several are selected. FileName is set
         ' before the event is raised so handlers can read it.
-        pubSettings.FileName = lvFiles.SelectedItems(0).SubItems(2).Text
+        pubSettings.FileName = lvFiles.SelectedItems(0).SubItems(cFILENAME).Text
         RaiseEvent LoadFile()
         Me.Close()
     End Sub
