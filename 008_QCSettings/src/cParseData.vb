@@ -87,8 +87,7 @@ Public Class cParseData
     End Function
 
     Private Function replaceNull(ByVal s As String) As String
-        Dim nullChar As Char = Chr(0)
-        s = s.Replace(CStr(nullChar), " ")
+        s = s.Replace(vbNullChar, " ")
         Return s
     End Function
 End Class
