@@ -256,9 +256,8 @@ Public Class frmHistory
             ' Green value
             '  test param valid
             If locDataHistory.ColumnValid(i, "green", DerivedView) Then
-                Dim sux As String = Me.locDataHistory.ColumnHeader(i, DerivedView)
                 gCol = New DataGridViewTextBoxColumn
-                gCol.HeaderText = "G" & Chr(13) & Chr(10) & sux
+                gCol.HeaderText = "G" & Chr(13) & Chr(10) & Me.locDataHistory.ColumnHeader(i, DerivedView)
                 gCol.DataPropertyName = "Green" & (i + 1).ToString
                 If Me.sCurrentView = "DEVI" Then gCol.DefaultCellStyle.Format = "+00;-00"
                 gCol.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
@@ -274,9 +273,8 @@ Public Class frmHistory
             ' Blue value
             '  test param valid
             If locDataHistory.ColumnValid(i, "blue", DerivedView) Then
-                Dim sux As String = Me.locDataHistory.ColumnHeader(i, DerivedView)
                 gCol = New DataGridViewTextBoxColumn
-                gCol.HeaderText = "B" & Chr(13) & Chr(10) & sux
+                gCol.HeaderText = "B" & Chr(13) & Chr(10) & Me.locDataHistory.ColumnHeader(i, DerivedView)
                 gCol.DataPropertyName = "Blue" & (i + 1).ToString
                 If Me.sCurrentView = "DEVI" Then gCol.DefaultCellStyle.Format = "+00;-00"
                 gCol.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
