@@ -497,8 +497,7 @@ Public Class DataHistory
                 End If
             End Using
 
-            Dim adps As OleDbDataAdapter = New OleDbDataAdapter()
-            Using adp As OleDbDataAdapter = adps
+            Using adp As OleDbDataAdapter = New OleDbDataAdapter()
 
 
                 cmdText = "SELECT * from Calculations WHERE ResultsSourceID=" & id.ToString
