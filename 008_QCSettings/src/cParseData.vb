@@ -11,7 +11,6 @@ Public Class cParseData
             Return Nothing
         End If
         Dim parts() As String
-        Dim result(,) As String
         Dim pos As Integer
         ' NULs become spaces first, so they also split readings.
         Dim s As String = replaceNull(locDensInput)
@@ -22,8 +21,7 @@ Public Class cParseData
             locDensInput = s.Substring(pos + 1)
             s = s.Substring(0, pos)
             parts = Split(s, Chr(3))
-            result = SplitDelims(parts)
-            Return result
+            Return SplitDelims(parts)
         End If
         locDensInput = s
         Return Nothing

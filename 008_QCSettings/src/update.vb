@@ -86,7 +86,6 @@ Public Class update
         adp.Connection.ConnectionString = myConnString
         EqDataset = adp.GetData
 
-        Dim updateCount As Integer
         ' Rows come straight from GetData and are all Unchanged, so Delete only marks each one
         ' Deleted and does not remove it. The Rows collection keeps its size and this For Each can
         ' go on. A row that was added in the same pass would be removed outright and would break
@@ -119,8 +118,7 @@ Public Class update
         Next
         ' One Update call writes both deletes and inserts, and the return counts both. Example: 2
         ' obsolete rows and 1 new row give 3.
-        updateCount = adp.Update(EqDataset)
-        Return updateCount
+        Return adp.Update(EqDataset)
     End Function
 
 #End Region
@@ -189,7 +187,6 @@ Public Class update
             Using localControlStripTable As dsControlStrips.ControlStripsDataTable = t.GetData() 'local data contained here
 
 
-                Dim updateCount As Integer
                 For Each dr As zalmeroData.sqlControlStrips.controlstripsRow In UpdateCSDataset.Tables("controlstrips").Rows
                     'update records found in webservice that already exist in local database as updates
                     'find strip in local database
@@ -229,8 +226,7 @@ Public Class update
                     End If
                 Next
 
-                updateCount = t.Update(localControlStripTable)
-                Return updateCount
+                Return t.Update(localControlStripTable)
             End Using
         End Using
 
