@@ -12,8 +12,8 @@ Public Class frmNewFile
         'remove illegal characters:
         Dim myRegex As System.Text.RegularExpressions.Regex
         ' Strips the characters Windows forbids in file names, e.g. "Lab A/B" gives "Lab AB".
-        Dim iValidCharacters As String = "[\\\/:\*\?""<>|]"
-        myRegex = New System.Text.RegularExpressions.Regex(iValidCharacters)
+        Dim sInvalidCharacters As String = "[\\\/:\*\?""<>|]"
+        myRegex = New System.Text.RegularExpressions.Regex(sInvalidCharacters)
         txtFileName.Text = myRegex.Replace(txtFileName.Text, "")
 
         If txtFileName.Text.Length > 0 Then btnOK.Enabled = True
