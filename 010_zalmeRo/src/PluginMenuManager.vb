@@ -73,7 +73,7 @@ Public Class PluginMenuManager
     End Sub
     Public Function addPluginMenu(ByRef fm As Form) As Boolean
         'should iterate through the menu items to see if plugin wants to add a text menu ref for customer forms
-        Dim p1plugins = plugins.FindForm(fm.Name)
+        Dim formPlugins = plugins.FindForm(fm.Name)
         Dim menu As MenuStrip
         ' An MDI child has no strip of its own, so items go on the parent's main menu.
         If fm.IsMdiChild Then
@@ -81,7 +81,7 @@ Public Class PluginMenuManager
         Else
             menu = fm.MainMenuStrip
         End If
-        For Each plugin As QCPlugin In p1plugins
+        For Each plugin As QCPlugin In formPlugins
             If plugin.addMenuItem = menu.Name Then
                 menu.Items.Add(plugin.menuItem)
                 plugin.parentForm = fm
