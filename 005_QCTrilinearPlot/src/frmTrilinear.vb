@@ -244,7 +244,7 @@ Public Class frmTrilinear
     
     Private Sub getNPR(ByVal npr As String)
         If isLoading Then Exit Sub
-        Dim qcm220 As String = My.Application.Info.DirectoryPath & "\QMMaster220.mdb"
+        Dim sMasterFile As String = My.Application.Info.DirectoryPath & "\QMMaster220.mdb"
         ' Binding a DataSource can auto-select the first strip. isUpdate stops that from loading
         ' its parameters before the user picks one.
         isUpdate = True
@@ -263,7 +263,7 @@ Public Class frmTrilinear
                 End Using
             End If
             Using myCSDA As DataSetControlStripsTableAdapters.ControlStripsTableAdapter = New DataSetControlStripsTableAdapters.ControlStripsTableAdapter
-                myCSDA.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Data Source=" & Chr(34) & qcm220 & Chr(34)
+                myCSDA.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Data Source=" & Chr(34) & sMasterFile & Chr(34)
                 Dim myCSDT As DataSetControlStrips.ControlStripsDataTable = myCSDA.GetData(npr)
                 If Not IsNothing(myAimsSourceDT) Then
                     Dim isOK As Boolean = False
@@ -301,13 +301,13 @@ Public Class frmTrilinear
 
     Private Sub ListBoxControlStrips_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxControlStrips.SelectedIndexChanged
         If isUpdate Then Exit Sub
-        Dim qcm220 As String = My.Application.Info.DirectoryPath & "\QMMaster220.mdb"
+        Dim sMasterFile As String = My.Application.Info.DirectoryPath & "\QMMaster220.mdb"
         Dim idCS As Integer = CInt(ListBoxControlStrips.SelectedValue)
         ' CInt of a Nothing SelectedValue gives 0 after the list is unbound, so this branch clears
         ' the parameter list instead.
         If idCS > 0 Then
             Using myPRDA As DataSetControlStripsTableAdapters.ProcessResultsTableAdapter = New DataSetControlStripsTableAdapters.ProcessResultsTableAdapter
-                myPRDA.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Data Source=" & Chr(34) & qcm220 & Chr(34)
+                myPRDA.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Data Source=" & Chr(34) & sMasterFile & Chr(34)
                 Dim myPRDT As DataSetControlStrips.ProcessResultsDataTable = myPRDA.GetData(idCS)
                 Me.ListBoxParameter.DisplayMember = "Parameter"
                 Me.ListBoxParameter.ValueMember = "Step"
