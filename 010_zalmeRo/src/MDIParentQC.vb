@@ -1164,15 +1164,15 @@ Public Class MDIParentQC
                 MessageBox.Show("Error code: M0010", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End Try
-            Dim dconneclt As DataConnect = New DataConnect(FName)
+            Dim dConnect As DataConnect = New DataConnect(FName)
             Try
-                myVersion = New dataVersion(dconneclt.oleConnection)
+                myVersion = New dataVersion(dConnect.oleConnection)
             Catch ex As Exception
                 MessageBox.Show("Error code: M0011", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 myVersion = Nothing
                 Return False
             End Try
-            dconneclt = Nothing
+            dConnect = Nothing
             If IsNothing(myVersion) Then
                 pubSettings.FileName = ""
                 Return SetupLab(FName)
