@@ -1429,7 +1429,7 @@ Public Class MDIParentQC
     ''' </summary>
     Public Function SetupData() As Boolean
         Dim labDetailsData As DataLabDetails
-        Dim iLabID As String
+        Dim sLabID As String
 
         bSettingUp = True
 
@@ -1454,8 +1454,8 @@ Public Class MDIParentQC
             'File is now invalid:
             Return False
         End If
-        iLabID = labDetailsData.LabID
-        pubSettings.LabID = iLabID
+        sLabID = labDetailsData.LabID
+        pubSettings.LabID = sLabID
 
         locLabName = labDetailsData.LabName
         pubSettings.LabName = locLabName
