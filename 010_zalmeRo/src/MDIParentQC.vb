@@ -1164,15 +1164,15 @@ Public Class MDIParentQC
                 MessageBox.Show("Error code: M0010", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End Try
-            Dim dconneclt As DataConnect = New DataConnect(FName)
+            Dim dConnect As DataConnect = New DataConnect(FName)
             Try
-                myVersion = New dataVersion(dconneclt.oleConnection)
+                myVersion = New dataVersion(dConnect.oleConnection)
             Catch ex As Exception
                 MessageBox.Show("Error code: M0011", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 myVersion = Nothing
                 Return False
             End Try
-            dconneclt = Nothing
+            dConnect = Nothing
             If IsNothing(myVersion) Then
                 pubSettings.FileName = ""
                 Return SetupLab(FName)
@@ -1429,7 +1429,7 @@ Public Class MDIParentQC
     ''' </summary>
     Public Function SetupData() As Boolean
         Dim labDetailsData As DataLabDetails
-        Dim iLabID As String
+        Dim sLabID As String
 
         bSettingUp = True
 
@@ -1454,8 +1454,8 @@ Public Class MDIParentQC
             'File is now invalid:
             Return False
         End If
-        iLabID = labDetailsData.LabID
-        pubSettings.LabID = iLabID
+        sLabID = labDetailsData.LabID
+        pubSettings.LabID = sLabID
 
         locLabName = labDetailsData.LabName
         pubSettings.LabName = locLabName
