@@ -31,17 +31,9 @@ Public Class StepAdjustments
         Dim strSQL As String
         strSQL = "SELECT ControlStripID FROM AdjustmentSource WHERE ID=" & adjID.ToString
         cmdGetCode = New OleDbCommand(strSQL, myConnection)
-        Dim drCD As OleDbDataReader
-        myConnection.Open()
-        Try
-            drCD = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
-        Catch
-            myConnection.Close()
-            Throw
-        End Try
         ' CloseConnection closes myConnection with the reader, so the adapter below reopens and
         ' closes it.
-        Using drCD
+        Using drCD As OleDbDataReader = OpenClosingReader(cmdGetCode)
             Try
                 ' The last row read wins; csid stays 0 when the ID is absent.
                 While drCD.Read()

@@ -479,17 +479,9 @@ Namespace QCAims
             Dim sbSQL As String
             sbSQL = "SELECT ControlStripID,Aim FROM AimsSource WHERE ID=" & aimsSourceid.ToString
             Dim cmd As New OleDbCommand(sbSQL, myConnection)
-            myConnection.Open()
             ' CloseConnection closes the connection when the reader is disposed. The adapter below
             ' can then open it again by itself.
-            Dim rStrip As OleDbDataReader = Nothing
-            Try
-                rStrip = cmd.ExecuteReader(CommandBehavior.CloseConnection)
-            Catch
-                myConnection.Close()
-                Throw
-            End Try
-            Using rStrip
+            Using rStrip As OleDbDataReader = OpenClosingReader(cmd)
                 Try
                     ' If no row is found, ControlStripID and Aim keep their earlier values.
                     While rStrip.Read()

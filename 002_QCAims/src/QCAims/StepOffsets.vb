@@ -51,17 +51,9 @@ Public Class StepOffsets
         Dim strSQL As String
         strSQL = "SELECT ControlStripID FROM RefOffsetsSource WHERE ID=" & ofsID.ToString
         cmdGetCode = New OleDbCommand(strSQL, myConnection)
-        myConnection.Open()
         ' CloseConnection closes myConnection with the reader, so the adapter below reopens and
         ' closes it.
-        Dim drCD As OleDbDataReader = Nothing
-        Try
-            drCD = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
-        Catch
-            myConnection.Close()
-            Throw
-        End Try
-        Using drCD
+        Using drCD As OleDbDataReader = OpenClosingReader(cmdGetCode)
             Try
                 ' The last row read wins; csid stays 0 when the ID is not found.
                 While drCD.Read()

@@ -32,17 +32,9 @@ Public Class StepReferences
         Dim strSQL As String
         strSQL = "SELECT ControlStripID,Code FROM RefStripsSource WHERE ID=" & refID.ToString
         cmdGetCode = New OleDbCommand(strSQL, myConnection)
-        myConnection.Open()
         ' CloseConnection closes myConnection when the reader is disposed, so the adapter below
         ' finds it closed and opens and closes it itself.
-        Dim drCD As OleDbDataReader = Nothing
-        Try
-            drCD = cmdGetCode.ExecuteReader(CommandBehavior.CloseConnection)
-        Catch
-            myConnection.Close()
-            Throw
-        End Try
-        Using drCD
+        Using drCD As OleDbDataReader = OpenClosingReader(cmdGetCode)
             Try
                 ' If several rows match, the last one read supplies csid and Code.
                 While drCD.Read()
