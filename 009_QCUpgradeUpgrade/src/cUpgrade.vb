@@ -2177,7 +2177,7 @@ Public Class cUpgrade
                 If Not IsDBNull(rwtypeSource.Item("ReferenceStripID")) Then
                     dr("ReferenceStripID") = hRefIDs.Item(rwtypeSource.Item("ReferenceStripID"))
                 Else
-                    MessageBox.Show("Invalid reference strip setting for code: " & CStr(rwtypeSource.Item("Aims.Code")), "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show("Invalid reference strip setting for code: " & CStr(rwtypeSource.Item("Code")), "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     dr("ReferenceStripID") = 0
 
 

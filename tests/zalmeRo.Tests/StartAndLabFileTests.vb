@@ -98,6 +98,18 @@ Public Class StartAndLabFileTests
     End Sub
 
     <Fact>
+    Public Sub AnAimWithoutReferenceStripIsUpgradedWithReferenceZero()
+        Dim sSource As String = NewLab("Old Lab", "00000000")
+        Sqlite(sSource, "INSERT INTO AimsSource (Code, Aim, ControlStripID) VALUES ('C41-1', 'C41 aim', 1)")
+        Dim sTarget As String = FreshTemplate()
+        Dim bOK As Boolean
+        Answering(New Dictionary(Of String, DialogResult), Sub() bOK = New QCUpgrade.Upgrade.cUpgrade().UpgradeV2(sSource, sTarget, 2.2F), asked)
+        Assert.True(bOK)
+        Assert.Equal({"Error"}, asked)
+        Assert.Equal("C41-1|0", Sqlite(sTarget, "SELECT Code, ReferenceStripID FROM AimsSource"))
+    End Sub
+
+    <Fact>
     Public Sub DataFolderDefaultsToLabdataInDocuments()
         Dim sFile As String = NewLab("Test Lab", "00000000")
         Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"No equipment", DialogResult.No}})
