@@ -1248,6 +1248,8 @@ Public Class cUpgrade
             Else 'invalid data
                 MessageBox.Show("Invalid data", "Error", _
                 MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ' Its header was written all the same, so its new ID is passed over.
+                rowIndex += 1
                 Continue For
             End If
             ' The rowIndex-th new ID belongs to the rowIndex-th source row, because the

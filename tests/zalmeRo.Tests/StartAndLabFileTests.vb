@@ -110,6 +110,24 @@ Public Class StartAndLabFileTests
     End Sub
 
     <Fact>
+    Public Sub V1OffsetsKeepTheirHeadersPastARowWithoutControlStrip()
+        ' A 1.x lab file: offsets hold one column per step and colour; the second row names no control strip.
+        Dim sTarget As String = FreshTemplate()
+        Dim sSource As String = Path.Combine(Path.GetDirectoryName(sTarget), "v1.mdb")
+        Dim sOffsets As String = String.Join(", ", From i In Enumerable.Range(1, 5) From c In {"R", "G", "B"} Select "Offset" & c & i & " INTEGER")
+        Sqlite(sSource, "CREATE TABLE Equipment (ID INTEGER PRIMARY KEY, Name TEXT, NPR TEXT, AimID INTEGER, VariantID INTEGER, Status INTEGER, Score INTEGER, Monitors INTEGER, LastMonDate DATETIME);" &
+            " CREATE TABLE ReferenceOffsets (ID INTEGER PRIMARY KEY, DateTime DATETIME, ControlStripID INTEGER, VariantID INTEGER, Code TEXT, " & sOffsets & ");" &
+            " CREATE TABLE AimSource (ID INTEGER PRIMARY KEY, ControlStripID INTEGER); CREATE TABLE Aims (ID INTEGER PRIMARY KEY, AimSourceID INTEGER, DateTime DATETIME, Code TEXT);" &
+            " CREATE TABLE MonitorSource (MonitorID INTEGER, EquipmentID INTEGER, AimID INTEGER); CREATE TABLE MonitorResults (ID INTEGER PRIMARY KEY); CREATE TABLE ControlStrips (ID INTEGER PRIMARY KEY, Name TEXT);" &
+            " INSERT INTO ReferenceOffsets (ControlStripID, VariantID, Code, OffsetR1) VALUES (1, 0, 'A', 1), (NULL, 0, 'B', 2), (1, 0, 'C', 3)")
+        Dim bOK As Boolean
+        Answering(New Dictionary(Of String, DialogResult), Sub() bOK = New QCUpgrade.Upgrade.cUpgrade().UpgradeV1(sSource, sTarget, 1.5F), asked)
+        Assert.True(bOK)
+        Assert.Equal({"Error"}, asked)
+        Assert.Equal("A|1;C|3", Sqlite(sTarget, "SELECT s.Code, o.Red FROM ReferenceOffsets o JOIN RefOffsetsSource s ON s.ID = o.RefOffsetsSourceID ORDER BY o.Red"))
+    End Sub
+
+    <Fact>
     Public Sub DataFolderDefaultsToLabdataInDocuments()
         Dim sFile As String = NewLab("Test Lab", "00000000")
         Using frm As MDIParentQC = MainWindow(sFile, New Dictionary(Of String, DialogResult) From {{"No equipment", DialogResult.No}})
