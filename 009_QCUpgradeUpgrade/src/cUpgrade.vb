@@ -531,7 +531,7 @@ Public Class cUpgrade
         'old pre 19/04/2005
         sSQL = "SELECT Equipment.ID,Equipment.NPR, MonitorSource.AimID, Equipment.VariantID, Equipment.Status, Equipment.Score, Equipment.Monitors, Equipment.LastMonDate, Equipment.Name"
         sSQL &= " FROM (MonitorSource RIGHT JOIN Equipment ON MonitorSource.EquipmentID = Equipment.ID) LEFT JOIN (ControlStrips RIGHT JOIN AimSource ON ControlStrips.ID = AimSource.ControlStripID) ON MonitorSource.AimID = AimSource.ID"
-        sSQL &= " GROUP BY Equipment.ID, MonitorSource.AimID, Equipment.VariantID, Equipment.Status, Equipment.Score, Equipment.Monitors, Equipment.LastMonDate, Equipment.Name;"
+        sSQL &= " GROUP BY Equipment.ID, Equipment.NPR, MonitorSource.AimID, Equipment.VariantID, Equipment.Status, Equipment.Score, Equipment.Monitors, Equipment.LastMonDate, Equipment.Name;"
         dasource1.UpdateCommand = cb1.GetUpdateCommand
         daSource.SelectCommand = New OleDb.OleDbCommand(sSQL, OleDBSourcecn)
         Try
