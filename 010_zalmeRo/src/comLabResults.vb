@@ -63,6 +63,7 @@ Public Class comLabResults
     ''' </summary>
     Private Sub BackgroundWorkerResults_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerResults.DoWork
         BackgroundWorkerResults.ReportProgress(0, "Collecting results")
+        success = 0
 
         dsUploadDataset = New dsResultsTransfer
         ' Tables are filled one at a time by separate queries, so the typed dataset's constraints
@@ -73,14 +74,17 @@ Public Class comLabResults
         If GetResultsSource() = 0 Then
             BackgroundWorkerResults.ReportProgress(0, "No new results to send")
             ' success is 1 when there is nothing to send, 2 when results were sent and marked, and
-            ' 0 when sending failed. Cancelling or a collection error leaves it unchanged.
+            ' 0 when sending failed. Cancelling or a collection error leaves it at 0.
             success = 1
         Else
             If BackgroundWorkerResults.CancellationPending Then
                 Exit Sub
             End If
 
-            GetResultsCalculations()
+            If GetResultsCalculations() < 0 Then
+                BackgroundWorkerResults.ReportProgress(0, "Error while collecting data")
+                Exit Sub
+            End If
             If BackgroundWorkerResults.CancellationPending Then
                 Exit Sub
             End If
@@ -362,7 +366,7 @@ Public Class comLabResults
                     adapt.Fill(dsUploadDataset, "Results")
                 Catch e As Exception
                     MessageBox.Show("Invalid database", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Return 0
+                    Return -1
                 End Try
 
             End Using
@@ -395,7 +399,7 @@ Public Class comLabResults
                     adapt.Fill(dsUploadDataset, "Calculations")
                 Catch e As Exception
                     MessageBox.Show("Invalid database", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Return 0
+                    Return -1
                 End Try
 
             End Using

@@ -130,6 +130,29 @@ Public Class WebJobTests
     End Sub
 
     <Fact>
+    Public Sub SendDataStopsWhenTheReadingsCalculationsCannotBeRead()
+        CleanSettingsFolder()
+        pubSettings = New QCSettings.QCsettings.xmlSetting(True)
+        Call New QCRegister.clsRegister().verifyRegistration("")
+        Dim sFile As String = FreshTemplate("sendfail.mdb")
+        pubSettings.FileName = sFile
+        pubDataConnect = New DataConnect(sFile)
+        Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Fail lab", Guid.NewGuid().ToString("N").Substring(0, 12)))
+        Assert.True(New DataEquipment(sFile).AddEquipment("Proc1", "M1", "C-41", "N", 1))
+        Sqlite(sFile, "INSERT INTO ResultsSource (EquipmentID, AimsSourceID, DateTime) VALUES (1, 0, datetime('now', '-1 day'))")
+        Using frm As New frmSendData(False)
+            frm.Show()
+            Assert.True(frm.SendData(sFile, 0, "", False), frm.txtStatus.Text)
+            ' The reading unsent again, its Calculations rows now unreadable: nothing goes and it stays unsent.
+            Sqlite(sFile, "UPDATE ResultsSource SET DateSent = NULL;ALTER TABLE Calculations RENAME TO CalculationsOld")
+            Dim asked As List(Of String) = Answering(New Dictionary(Of String, Windows.Forms.DialogResult), Sub() Assert.False(frm.SendData(sFile, 0, "", False)))
+            Assert.Equal({"Error"}, asked)
+            Assert.Contains("Error while sending data", frm.txtStatus.Text)
+        End Using
+        Assert.Equal("1", Sqlite(sFile, "SELECT COUNT(*) FROM ResultsSource WHERE DateSent IS NULL"))
+    End Sub
+
+    <Fact>
     Public Sub MessageBroughtBackBySendIsListedAndErased()
         CleanSettingsFolder()
         pubSettings = New QCSettings.QCsettings.xmlSetting(True)
