@@ -240,6 +240,7 @@ Public Class frmHistory
             ' Red value
             '  test param valid
             If locDataHistory.ColumnValid(i, "red", DerivedView) Then
+                gCol = New DataGridViewTextBoxColumn
                 gCol.HeaderText = "R" & Chr(13) & Chr(10) & Me.locDataHistory.ColumnHeader(i, DerivedView)
                 gCol.DataPropertyName = "Red" & (i + 1).ToString
                 If Me.sCurrentView = "DEVI" Then gCol.DefaultCellStyle.Format = "+00;-00"

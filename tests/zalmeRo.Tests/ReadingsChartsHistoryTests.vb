@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports Xunit
 Imports zalmeRo
 Imports QCAims.QCAims
@@ -9,6 +10,14 @@ Public Class ReadingsChartsHistoryTests
     Private Function LabWithAim() As Integer
         FreshLab()
         Return AddFilmLineWithAim()
+    End Function
+
+    ''' <summary>The film line's history window shown, its lab row in the open lab file.</summary>
+    Private Function ShownHistory() As frmHistory
+        Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Lab", "L1"))
+        Dim frm As New frmHistory(1, "Film line", 1, "C-41 Control Strip", Nothing)
+        frm.Show()
+        Return frm
     End Function
 
     <Fact>
@@ -92,5 +101,15 @@ Public Class ReadingsChartsHistoryTests
         Assert.Equal(1, myHistory.DeleteRecord(iMon))
         Assert.Equal(1, New QCHistory.DataHistory(1, 1, True, pubSettings.FileName).GetData.Tables("DEVI").Rows.Count)
         Assert.Equal(1S, New MainData.Status(1, 1).m)
+    End Sub
+
+    <Fact>
+    Public Sub HistoryShowsEachChannelOfAStepReadInDensityAndColour()
+        LabWithAim()
+        ' D-min is worked out in density as well as in red, green and blue.
+        Sqlite(pubSettings.FileName, "UPDATE ProcessResults SET Density='R1' WHERE ControlStripID=1 AND Step=1")
+        Using frm As frmHistory = ShownHistory()
+            Assert.Equal({"Density1", "Red1", "Green1", "Blue1"}, frm.dgvHistory.Columns.Cast(Of DataGridViewColumn).Skip(4).Take(4).Select(Function(c) c.DataPropertyName))
+        End Using
     End Sub
 End Class
