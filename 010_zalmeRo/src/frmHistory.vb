@@ -340,6 +340,7 @@ Public Class frmHistory
     Private Sub DeleteStrip()
         Dim cmT As CurrencyManager
         cmT = CType(Me.BindingContext(dgvHistory.DataSource, dgvHistory.DataMember), CurrencyManager)
+        If cmT.Position < 0 Then Exit Sub
         Dim drv As DataRowView
         Dim dv As DataView = CType(cmT.List, DataView)
         drv = dv.Item(cmT.Position)

@@ -112,4 +112,14 @@ Public Class ReadingsChartsHistoryTests
             Assert.Equal({"Density1", "Red1", "Green1", "Blue1"}, frm.dgvHistory.Columns.Cast(Of DataGridViewColumn).Skip(4).Take(4).Select(Function(c) c.DataPropertyName))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DeleteInAHistoryWithNoReadingLeftAsksNothing()
+        SaveReading(LabWithAim(), #3/1/2020#, 22, 48, 68)
+        Using frm As frmHistory = ShownHistory()
+            Dim answers As New Dictionary(Of String, DialogResult) From {{"Confirm Delete", DialogResult.Yes}}
+            Assert.Equal({"Confirm Delete", ""}, Answering(answers, Sub() frm.DeleteToolStripMenuItem.PerformClick()))
+            Assert.Empty(Answering(answers, Sub() frm.DeleteToolStripMenuItem.PerformClick()))
+        End Using
+    End Sub
 End Class
