@@ -327,6 +327,7 @@ Public Class frmHistory
         '
         ' loads on screen editor for densities, calcs, resutls
         '
+        If Me.BindingContext(dgvHistory.DataSource, dgvHistory.DataMember).Position < 0 Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         ' The editor opens on the selected record's aim source and monitoring IDs. Its SaveUpdate
         ' is handled below while it is open.

@@ -122,4 +122,13 @@ Public Class ReadingsChartsHistoryTests
             Assert.Empty(Answering(answers, Sub() frm.DeleteToolStripMenuItem.PerformClick()))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EditInAHistoryWithNoReadingOpensNothingAndLeavesTheCursor()
+        LabWithAim()
+        Using frm As frmHistory = ShownHistory()
+            frm.EditToolStripMenuItem.PerformClick()
+            Assert.Equal(Cursors.Default, frm.Cursor)
+        End Using
+    End Sub
 End Class
