@@ -240,6 +240,7 @@ Public Class frmHistory
             ' Red value
             '  test param valid
             If locDataHistory.ColumnValid(i, "red", DerivedView) Then
+                gCol = New DataGridViewTextBoxColumn
                 gCol.HeaderText = "R" & Chr(13) & Chr(10) & Me.locDataHistory.ColumnHeader(i, DerivedView)
                 gCol.DataPropertyName = "Red" & (i + 1).ToString
                 If Me.sCurrentView = "DEVI" Then gCol.DefaultCellStyle.Format = "+00;-00"
@@ -326,6 +327,7 @@ Public Class frmHistory
         '
         ' loads on screen editor for densities, calcs, resutls
         '
+        If Me.BindingContext(dgvHistory.DataSource, dgvHistory.DataMember).Position < 0 Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         ' The editor opens on the selected record's aim source and monitoring IDs. Its SaveUpdate
         ' is handled below while it is open.
@@ -339,6 +341,7 @@ Public Class frmHistory
     Private Sub DeleteStrip()
         Dim cmT As CurrencyManager
         cmT = CType(Me.BindingContext(dgvHistory.DataSource, dgvHistory.DataMember), CurrencyManager)
+        If cmT.Position < 0 Then Exit Sub
         Dim drv As DataRowView
         Dim dv As DataView = CType(cmT.List, DataView)
         drv = dv.Item(cmT.Position)
