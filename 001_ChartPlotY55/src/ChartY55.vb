@@ -68,7 +68,7 @@ Public Class ChartY55
     Private BlueMarker As BlueMarker
     Private GreenMarker As GreenMarker
     Private DenMarker As DenMarker
-    Private iAims() As Integer = {10, 20, 30}
+    Private iAims() As Integer = {10, 20, 30, 40}
     Private bShowAim As Boolean
     Private arrTicks() As Integer
     Private bShowDetail As Boolean

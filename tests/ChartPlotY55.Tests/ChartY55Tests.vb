@@ -38,4 +38,23 @@ Public Class ChartY55Tests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AimsOfAllFourSeriesArePaintedBeforeAnyAreSet()
+        Dim myTable As New Global.ChartPlotY55.DataSetY55.DataTableY55DataTable
+        ' Left as a new chart is: four series, no aims given; the last row has no code, so aims are painted.
+        For Each iValue As Short In {1, -1, 0}
+            myTable.AddDataTableY55Row("01/02", If(myTable.Rows.Count < 2, "A", Nothing), "", "", iValue, iValue, iValue, iValue, New Date(2024, 2, 1))
+        Next
+        Using myChart As New Global.ChartPlotY55.ChartY55
+            myChart.SetBounds(0, 0, 500, 300)
+            myChart.PlotDataset(myTable)
+            Assert.True(myChart.ChartInitialize(True))
+            myChart.ShowDetailedYAxis(False)
+            Using myImage As New Bitmap(myChart.ChartImage())
+                ' The aim values are written in black in the white strip at the right edge.
+                Assert.True(Enumerable.Range(0, 300).Any(Function(y) Enumerable.Range(480, 20).Any(Function(x) myImage.GetPixel(x, y).R < 100)))
+            End Using
+        End Using
+    End Sub
 End Class
