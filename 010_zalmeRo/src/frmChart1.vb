@@ -491,12 +491,14 @@ Public Class frmChart1
     End Sub
     ''' <summary>
     ''' strec is the scroll bar value. It needs one data set per chart, so SetupData must have
-    ''' completed for every step.
+    ''' completed for every step. Nothing is replotted when the first data set has fewer than two
+    ''' records.
     ''' </summary>
     Private Sub GetChartData(ByVal strec As Integer, ByVal recs As Integer)
         Dim count As Integer
         ' Only the first chart is initialised with True, as in SetupData.
         For count = 0 To ChartCount - 1
+            If myDatachart(count).RecordCount < 2 Then Exit Sub
             mycharts(count).PlotDataset(myDatachart(count)(strec, recs))
             If count = 0 Then
                 mycharts(count).ChartInitialize(True)

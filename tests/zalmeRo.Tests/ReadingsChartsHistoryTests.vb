@@ -76,6 +76,24 @@ Public Class ReadingsChartsHistoryTests
         Assert.True(New IO.FileInfo(sPng).Length > 0)
     End Sub
 
+    ''' <summary>Moves the chart window's scroll bar to iValue as a user drags it.</summary>
+    Private Sub ScrollChart(ByVal chart As frmChart1, ByVal iValue As Integer)
+        chart.HScrollChart.Value = iValue
+        GetType(System.Windows.Forms.ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart.HScrollChart, New Object() {New System.Windows.Forms.ScrollEventArgs(System.Windows.Forms.ScrollEventType.ThumbPosition, iValue)})
+    End Sub
+
+    <Fact>
+    Public Sub ChartOfEquipmentWithoutReadingsStaysEmptyWhenScrolled()
+        FreshLab()
+        AddChartReadings(0)
+        Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
+            Assert.Equal({"No data", "Error"}, Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.Show()))
+            ScrollChart(chart, 1)
+            Assert.True(chart.Visible)
+            Assert.Empty(chart.Controls.OfType(Of ChartPlotY55.ChartY55)().SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Label)()))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub HistoryListsReadingsThatAreEditedRecalculatedAndDeleted()
         Dim iAim As Integer = LabWithAim()
