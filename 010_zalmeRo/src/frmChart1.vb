@@ -490,14 +490,13 @@ Public Class frmChart1
         GetChartData(iStart, iPoints)
     End Sub
     ''' <summary>
-    ''' strec is the scroll bar value. It needs one data set per chart, so SetupData must have
-    ''' completed for every step. Nothing is replotted when the first data set has fewer than two
-    ''' records.
+    ''' strec is the scroll bar value. Only the charts that SetupData gave a data set are replotted,
+    ''' and none when the first data set has fewer than two records.
     ''' </summary>
     Private Sub GetChartData(ByVal strec As Integer, ByVal recs As Integer)
         Dim count As Integer
         ' Only the first chart is initialised with True, as in SetupData.
-        For count = 0 To ChartCount - 1
+        For count = 0 To myDatachart.Count - 1
             If myDatachart(count).RecordCount < 2 Then Exit Sub
             mycharts(count).PlotDataset(myDatachart(count)(strec, recs))
             If count = 0 Then

@@ -95,6 +95,21 @@ Public Class ReadingsChartsHistoryTests
     End Sub
 
     <Fact>
+    Public Sub ChartScrollsTheStepsThatHaveReadingsWhenALaterStepHasNone()
+        FreshLab()
+        AddChartReadings(12)
+        ' The readings lack the third result step, so its chart cannot be set up.
+        Sqlite(pubSettings.FileName, "DELETE FROM Calculations WHERE Step = 3")
+        Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
+            Assert.Equal({"No data", "Error"}, Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.Show()))
+            Dim myFirst As ChartPlotY55.ChartY55 = chart.Controls.OfType(Of ChartPlotY55.ChartY55)().First()
+            Assert.False(myFirst.Controls("txt0").Text.StartsWith("01-Mar"))
+            ScrollChart(chart, 0)
+            Assert.StartsWith("01-Mar", myFirst.Controls("txt0").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub HistoryListsReadingsThatAreEditedRecalculatedAndDeleted()
         Dim iAim As Integer = LabWithAim()
         SaveReading(iAim, #3/1/2020#, 22, 48, 68)
