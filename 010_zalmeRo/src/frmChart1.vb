@@ -778,6 +778,8 @@ Public Class frmChart1
     Private Sub SaveImage()
         Dim sFileName As String
         Dim iWidth As Integer, IHeight As Integer
+        ' A chart that SetupData could not fill has no last reading to report, so nothing is saved.
+        If myDatachart(0).RecordCount < 2 Then Exit Sub
         Dim mylabData As New DataLabDetails(pubDataConnect.oleConnection)
         mylabData.OpenLabData()
         Dim cleanName As String
@@ -912,7 +914,7 @@ Public Class frmChart1
                             graphicsImage.DrawString(sLabName & ": " & sEquipmentName & ": " & sEQType, font, System.Drawing.Brushes.Black, rect, sf)
 
                             ' add the amended comment - the normal comment is never displayed with the chart
-                            If bComment Then
+                            If bComment AndAlso myDatachart(0).RecordCount > 1 Then
                                 rect.X = iWidth - 210
                                 rect.Width = 200
                                 Dim sLine As String

@@ -95,6 +95,22 @@ Public Class ReadingsChartsHistoryTests
     End Sub
 
     <Fact>
+    Public Sub ChartWithoutReadingsIsCopiedAndClosedWithItsAutomaticSave()
+        Dim sFolder As String = IO.Path.GetDirectoryName(FreshLab())
+        pubSettings.DataFolder = sFolder
+        Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Lab", "L1"))
+        AddChartReadings(0)
+        pubSettings.ChartSave = True
+        Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
+            Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.Show())
+            chart.ChartComment = True
+            chart.CopyToClipboardToolStripMenuItem1.PerformClick()
+            Assert.Empty(Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.btnClose.PerformClick()))
+            Assert.True(chart.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChartScrollsTheStepsThatHaveReadingsWhenALaterStepHasNone()
         FreshLab()
         AddChartReadings(12)
