@@ -490,13 +490,14 @@ Public Class frmChart1
         GetChartData(iStart, iPoints)
     End Sub
     ''' <summary>
-    ''' strec is the scroll bar value. It needs one data set per chart, so SetupData must have
-    ''' completed for every step.
+    ''' strec is the scroll bar value. Only the charts that SetupData gave a data set are replotted,
+    ''' and none when the first data set has fewer than two records.
     ''' </summary>
     Private Sub GetChartData(ByVal strec As Integer, ByVal recs As Integer)
         Dim count As Integer
         ' Only the first chart is initialised with True, as in SetupData.
-        For count = 0 To ChartCount - 1
+        For count = 0 To myDatachart.Count - 1
+            If myDatachart(count).RecordCount < 2 Then Exit Sub
             mycharts(count).PlotDataset(myDatachart(count)(strec, recs))
             If count = 0 Then
                 mycharts(count).ChartInitialize(True)
@@ -777,6 +778,8 @@ Public Class frmChart1
     Private Sub SaveImage()
         Dim sFileName As String
         Dim iWidth As Integer, IHeight As Integer
+        ' A chart that SetupData could not fill has no last reading to report, so nothing is saved.
+        If myDatachart(0).RecordCount < 2 Then Exit Sub
         Dim mylabData As New DataLabDetails(pubDataConnect.oleConnection)
         mylabData.OpenLabData()
         Dim cleanName As String
@@ -911,7 +914,7 @@ Public Class frmChart1
                             graphicsImage.DrawString(sLabName & ": " & sEquipmentName & ": " & sEQType, font, System.Drawing.Brushes.Black, rect, sf)
 
                             ' add the amended comment - the normal comment is never displayed with the chart
-                            If bComment Then
+                            If bComment AndAlso myDatachart(0).RecordCount > 1 Then
                                 rect.X = iWidth - 210
                                 rect.Width = 200
                                 Dim sLine As String

@@ -85,6 +85,55 @@ Public Class ReadingsChartsHistoryTests
         Assert.True(New IO.FileInfo(sPng).Length > 0)
     End Sub
 
+    ''' <summary>Moves the chart window's scroll bar to iValue as a user drags it.</summary>
+    Private Sub ScrollChart(ByVal chart As frmChart1, ByVal iValue As Integer)
+        chart.HScrollChart.Value = iValue
+        GetType(System.Windows.Forms.ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart.HScrollChart, New Object() {New System.Windows.Forms.ScrollEventArgs(System.Windows.Forms.ScrollEventType.ThumbPosition, iValue)})
+    End Sub
+
+    <Fact>
+    Public Sub ChartOfEquipmentWithoutReadingsStaysEmptyWhenScrolled()
+        FreshLab()
+        AddChartReadings(0)
+        Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
+            Assert.Equal({"No data", "Error"}, Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.Show()))
+            ScrollChart(chart, 1)
+            Assert.True(chart.Visible)
+            Assert.Empty(chart.Controls.OfType(Of ChartPlotY55.ChartY55)().SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Label)()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChartWithoutReadingsIsCopiedAndClosedWithItsAutomaticSave()
+        Dim sFolder As String = IO.Path.GetDirectoryName(FreshLab())
+        pubSettings.DataFolder = sFolder
+        Assert.True(New DataLabDetails(pubDataConnect.oleConnection).NewLab("Lab", "L1"))
+        AddChartReadings(0)
+        pubSettings.ChartSave = True
+        Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
+            Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.Show())
+            chart.ChartComment = True
+            chart.CopyToClipboardToolStripMenuItem1.PerformClick()
+            Assert.Empty(Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.btnClose.PerformClick()))
+            Assert.True(chart.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChartScrollsTheStepsThatHaveReadingsWhenALaterStepHasNone()
+        FreshLab()
+        AddChartReadings(12)
+        ' The readings lack the third result step, so its chart cannot be set up.
+        Sqlite(pubSettings.FileName, "DELETE FROM Calculations WHERE Step = 3")
+        Using chart As New frmChart1("Lab", 1, 1, "C-41", "Proc1", Nothing)
+            Assert.Equal({"No data", "Error"}, Answering(New Dictionary(Of String, System.Windows.Forms.DialogResult), Sub() chart.Show()))
+            Dim myFirst As ChartPlotY55.ChartY55 = chart.Controls.OfType(Of ChartPlotY55.ChartY55)().First()
+            Assert.False(myFirst.Controls("txt0").Text.StartsWith("01-Mar"))
+            ScrollChart(chart, 0)
+            Assert.StartsWith("01-Mar", myFirst.Controls("txt0").Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub HistoryListsReadingsThatAreEditedRecalculatedAndDeleted()
         Dim iAim As Integer = LabWithAim()
