@@ -491,7 +491,7 @@ Public Class frmChart1
     End Sub
     ''' <summary>
     ''' strec is the scroll bar value. Only the charts that SetupData gave a data set are replotted,
-    ''' and none when the first data set has fewer than two records.
+    ''' up to the first data set with fewer than two records.
     ''' </summary>
     Private Sub GetChartData(ByVal strec As Integer, ByVal recs As Integer)
         Dim count As Integer
